@@ -1,0 +1,3 @@
+Partial Class frmAssesseeIndex
+    Inherits System.Windows.Forms.Form
+End Class
