@@ -1,6 +1,7 @@
 Imports CrystalDecisions.CrystalReports.Engine
 Imports System.Data.OleDb
 
+Namespace GalreRenUpdate
 Public Class clsUpdateDB
     Sub ChangeDB()
         CreateTable()
@@ -74,3 +75,4 @@ Public Class clsUpdateDB
 
     End Sub
 End Class
+End Namespace
