@@ -99,7 +99,7 @@ Public Class frmChallan
             ' The same tax code means different text under each challan number, for example 0020
             ' under 280 and under 281. Codes are matched as text, so leading zeros count. Codes
             ' not listed are shown unchanged.
-            Select Case sprChallanDetails1_Sheet1.Cells(i, 1).Text
+            Select Case sprChallanDetails1_Sheet1.Cells(i, 1).Text.Replace("ITNS", "")
                 Case "280"
                     Select Case sprChallanDetails1_Sheet1.Cells(i, 6).Text
                         Case "0020"
