@@ -74,6 +74,31 @@ Partial Public Class frmChallan284
         Me.Cursor = Cursors.Default
         blnNew = False
     End Sub
+    Private Sub btnNew_Click(sender As Object, e As EventArgs) Handles btnNew.Click
+        ResetChallan()
+    End Sub
+
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        SaveChallan()
+    End Sub
+
+    Private Sub btnEPayment_Click(sender As Object, e As EventArgs) Handles btnEPayment.Click
+        If LicenseType = License_Type.DEMO_EXPIRED Then
+            MsgBox("Demo Version Expired.Challan will be completly filled with master data for e-Payment." & vbCrLf & "This feature available only with License Version" & vbCrLf & "Pleasse contact Bluefield Software Pvt. Ltd. " & vbCrLf & "PhNo. (0000) 5550100 Fax: (0000) 5550199", MsgBoxStyle.Exclamation)
+            Exit Sub
+        Else
+            Epayment()
+        End If
+    End Sub
+
+    Private Sub txtLeft_TextChanged(sender As Object, e As EventArgs) Handles txtLeft.TextChanged
+        blnMarginChange = True
+    End Sub
+
+    Private Sub txtTop_TextChanged(sender As Object, e As EventArgs) Handles txtTop.TextChanged
+        blnMarginChange = True
+    End Sub
+
     Private Sub rad109_CheckedChanged(sender As Object, e As EventArgs) Handles rad109.CheckedChanged
         strTypeOFPayment = "109"
     End Sub
