@@ -252,7 +252,8 @@ Partial Public Class frmChallan285
             If dTable.Columns.Contains("EqualizationLevy") Then
                 txtEqualisationLevy.Text = Val(IIf(IsDBNull(dTable.Rows(0).Item("EqualizationLevy")), 0, dTable.Rows(0).Item("EqualizationLevy")))
             Else
-                txtEqualisationLevy.Text = ""
+                ' SaveChallan keeps the levy in IncomeTax as well.
+                txtEqualisationLevy.Text = Val(IIf(IsDBNull(dTable.Rows(0).Item("IncomeTax")), 0, dTable.Rows(0).Item("IncomeTax")))
             End If
             txtInterest.Text = Val(IIf(IsDBNull(dTable.Rows(0).Item("Interest")), 0, dTable.Rows(0).Item("Interest")))
             txtPenalty.Text = Val(IIf(IsDBNull(dTable.Rows(0).Item("Penalty")), 0, dTable.Rows(0).Item("Penalty")))
