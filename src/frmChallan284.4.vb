@@ -165,7 +165,7 @@ Partial Public Class frmChallan284
         drvr.PerformsendKeysByName("Add_MOBILE", txtMobile.Text)
 
         ' The browser driver is released once all fields have been sent.
-        drvr.DisposeForDriver(strWebbrowser)
+        drvr.DisposeForDriver("Chrome")
 
     End Sub
 

@@ -515,9 +515,9 @@ Partial Public Class frmChallan285
 
         Dim Listyear As System.Collections.Generic.IList(Of OpenQA.Selenium.IWebElement) = obj285.getListofElementsbyIdOrName("FinancialYearId")
         For Each element As OpenQA.Selenium.IWebElement In Listyear
-            ' Shortens the assessment year to the site's text. For example, "2017-2018" becomes
+            ' Shortens the financial year to the site's text. For example, "2017-2018" becomes
             ' "2017-18". It is applied to every element found under "FinancialYearId".
-            obj285.PerformDropdownUsingWebElement(element, cboAY.Text.Replace("-20", "-"), "Text")
+            obj285.PerformDropdownUsingWebElement(element, lblFY.Text.Replace("-20", "-"), "Text")
         Next
 
         obj285.PerformsendKeysByName("PAN", txtPAN.Text)
@@ -553,7 +553,7 @@ Partial Public Class frmChallan285
         If radEpayImmediate.Checked = True Then obj285.PerformXPath("/html/body/div[2]/div[2]/div[2]/div[2]/div[2]/form/section[8]/div/div/div/div[1]/input")
         If radEPaySubsequentDate.Checked = True Then obj285.PerformXPath("/html/body/div[2]/div[2]/div[2]/div[2]/div[2]/form/section[8]/div/div/div/div[2]/input")
 
-        ' The driver is released with the browser name held in strWebbrowser.
-        obj285.DisposeForDriver(strWebbrowser)
+        ' The driver is released for the browser it started.
+        obj285.DisposeForDriver("Chrome")
     End Sub
 End Class

@@ -28,6 +28,7 @@ Partial Public Class frmChallan285
             .elements("Add_Line5").value = txtAddress5.Text
             .elements("Add_PIN").value = txtPin.Text
             .elements("Add_State").SelectedIndex = Val(EncodeStateForEpayment2(cboState.Text)) - 1
+            .elements("FinancialYearId").value = lblFY.Text.Replace("-20", "-")
             .elements("PAN").value = txtPAN.Text
             .elements("Add_EMAIL").value = txtEmail.Text
             .elements("Add_MOBILE").value = txtMobile.Text
