@@ -1326,7 +1326,6 @@ Partial Class frmChallan285
         Me.btnPreview.TabIndex = 2
         Me.btnPreview.Text = "Pre&view"
         Me.btnPreview.UseVisualStyleBackColor = False
-        Me.btnPreview.Visible = False
         '
         'btnSave
         '
