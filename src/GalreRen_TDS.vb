@@ -491,7 +491,7 @@ L1:
                 strStateCode = "06"
             Case "CHANDIGARH"
                 strStateCode = "07"
-            Case "CHHATTISGARH", "CHHATISHGARH"
+            Case "CHHATTISGARH", "CHHATISHGARH", "CHHATISGARH"
                 strStateCode = "08"
             Case "DADRA AND NAGAR HAVELI"
                 strStateCode = "09"
@@ -1087,7 +1087,7 @@ L1:
                 intIndex = 5
             Case "CHANDIGARH"
                 intIndex = 6
-            Case "CHHATTISGARH", "CHHATISHGARH"
+            Case "CHHATTISGARH", "CHHATISHGARH", "CHHATISGARH"
                 intIndex = 7
             Case "DADRA AND NAGAR HAVELI", "DADRA & NAGAR HAVELI"
                 intIndex = 8
@@ -1221,7 +1221,7 @@ L1:
                 strStateCode = "31"
             Case "WEST BENGAL"
                 strStateCode = "32"
-            Case "CHHATTISGARH", "CHHATISHGARH"
+            Case "CHHATTISGARH", "CHHATISHGARH", "CHHATISGARH"
                 strStateCode = "33"
             Case "UTTARANCHAL", "UTTARAKHAND"
                 strStateCode = "34"
