@@ -12,6 +12,7 @@ Public Class clsAutoUpdate
             Dim objUpdateDetails As UpdateDetsils = Nothing
 
             Dim strAPIUrl As String = "https://crm.peldedor.com/api/productversion?productname=GalreRen%20e-TDS&type=AutoUpdate"
+            If dsApplicationSetting.Tables(0).Select("KeyName ='UpdateAPIUrl'").Length > 0 Then strAPIUrl = dsApplicationSetting.Tables(0).Select("KeyName ='UpdateAPIUrl'")(0).Item("KeyValue")
             strReader = New StreamReader(objWebClient.OpenRead(strAPIUrl))
 
 

@@ -326,6 +326,10 @@ Partial Public Class frmAssesseeIndex
     Private Sub bgLicensing_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgLicensing.RunWorkerCompleted
         bgLicensing.Dispose()
     End Sub
+    Private Sub frmAssesseeIndex_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        bgUpdate.RunWorkerAsync()
+    End Sub
+
     Private Sub bgUpdate_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgUpdate.DoWork
         If blnUpdateSW = True Then
             clsAutoUpdate.CheckForUpdate()
@@ -505,6 +509,8 @@ ErrProc:
 
     Private Sub picPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picPrint.Click
         If ShowDialogMSG("Are you sure want to update chrome driver") = Windows.Forms.DialogResult.Yes Then
+            Dim strDriverUrl As String = "https://downloads.vendor.example/Temp/chromedriver.exe"
+            If dsApplicationSetting.Tables(0).Select("KeyName ='ChromeDriverUrl'").Length > 0 Then strDriverUrl = dsApplicationSetting.Tables(0).Select("KeyName ='ChromeDriverUrl'")(0).Item("KeyValue")
             Me.Cursor = Cursors.WaitCursor
             If File.Exists(Application.StartupPath & "\chromedriver.exe") = True Then
                 If File.Exists(Application.StartupPath & "\chromedriverOld.exe") = True Then
@@ -513,12 +519,12 @@ ErrProc:
                 My.Computer.FileSystem.RenameFile(Application.StartupPath & "\chromedriver.exe", "chromedriverOld.exe")
 
                 Dim objWC As New WebClient
-                objWC.DownloadFile("https://downloads.vendor.example/Temp/chromedriver.exe", Application.StartupPath & "\chromedriver.exe")
+                objWC.DownloadFile(strDriverUrl, Application.StartupPath & "\chromedriver.exe")
 
 
             Else
                 Dim objWC As New WebClient
-                objWC.DownloadFile("https://downloads.vendor.example/Temp/chromedriver.exe", Application.StartupPath & "\chromedriver.exe")
+                objWC.DownloadFile(strDriverUrl, Application.StartupPath & "\chromedriver.exe")
             End If
             Me.Cursor = Cursors.Default
             ShowMessage("Chrome Driver Update Successfully.")

@@ -6,6 +6,8 @@ out="$PWD/out/tests"
 dotnet build tests/VeldeTor.Tests/VeldeTor.Tests.vbproj -o "$out" -nologo -v q
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472"
 cp "$runner"/* "$out"/
+# The explorer stand-in is on the PATH, as in the start command.
+export PATH="$PWD/stubs/explorer:$PATH"
 cd "$out"
 # A window manager gives the windows focus, so forms get their Activated event as on a desktop.
 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" bash -c 'openbox > /dev/null 2>&1 & sleep 1; mono xunit.console.exe VeldeTor.Tests.dll -parallel none -noshadow'
