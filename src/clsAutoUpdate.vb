@@ -62,7 +62,7 @@ Public Class clsAutoUpdate
                 End If
             End If
         Catch ex As Exception
-            If Err.Description = "The remote name could not be resolved: 'crm.peldedor.com'" Or Err.Description = "Unable to connect to the remote server" Then
+            If Err.Description = "The remote name could not be resolved: 'crm.peldedor.com'" Or Err.Description = "Unable to connect to the remote server" Or Err.Description = "Error: NameResolutionFailure" Or Err.Description.StartsWith("Error: ConnectFailure") Then
             Else
                 MsgBox(Err.Description)
             End If

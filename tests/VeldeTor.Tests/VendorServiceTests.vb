@@ -43,6 +43,15 @@ Public Class VendorServiceTests
         Return ver.Major & "." & ver.Minor & "." & ver.Revision
     End Function
 
+    ' The update check leaves its tray icon undisposed on a finished worker thread; Mono's finalizer
+    ' of that icon fails once the display is closed and stops the test run. Tell it to skip it.
+    Private Sub LeaveTheIconUnfinalized(ByVal frmBalloon As Form)
+        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+        Dim hOwner = CType(frmBalloon.GetType().GetField("owner", flags).GetValue(frmBalloon), IntPtr)
+        Dim frmIcon = Control.FromHandle(hOwner)
+        GC.SuppressFinalize(frmIcon.GetType().GetField("owner", flags).GetValue(frmIcon))
+    End Sub
+
     ' A click on a picture, as the user gives it.
     Private Sub ClickOn(ByVal ctl As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, {EventArgs.Empty})
@@ -76,7 +85,9 @@ Public Class VendorServiceTests
                   File.Delete(strSetup)
                   Dim strServer = StartWithUpdateService(ServiceFolder("9.9.9"))
                   Assert.Equal("setup 9.9.9", File.ReadAllText(strSetup))
-                  Assert.Contains(Application.OpenForms.Cast(Of Form), Function(f) f.GetType().Name = "BalloonWindow")
+                  Dim frmBalloon = Application.OpenForms.Cast(Of Form).Single(Function(f) f.GetType().Name = "BalloonWindow")
+                  Assert.Contains("new Version GalreRen Challan 9.9.9", frmBalloon.Text)
+                  LeaveTheIconUnfinalized(frmBalloon)
 
                   Answer(DialogResult.Yes)
                   Assert.Equal({strServer & "GalreRen%20Challan%20Setup%209.9.9.exe"}, ExplorerGets(VeldeTor.My.MyProject.Forms.frmAssesseeIndex.picLiveUpdate))
@@ -135,5 +146,27 @@ Public Class VendorServiceTests
                    client.BSChangePwd("demo", "pw1", "pw2"),
                    client.BSAcBalance("demo", "pw1")}
         AppDomain.CurrentDomain.SetData("results", lst.Select(Function(el) String.Join("|", el.ChildNodes.Cast(Of Xml.XmlNode).Select(Function(n) n.InnerText))).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub UnreachableUpdateServiceIsPassedOverQuietly()
+        RunUI(Sub()
+                  Dim tcp As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+                  tcp.Start()
+                  Dim intPort = CType(tcp.LocalEndpoint, Net.IPEndPoint).Port
+                  tcp.Stop()
+                  Dim strFolder = NewDatabase()
+                  WriteSettings(strFolder)
+                  Dim ds As New DataSet
+                  ds.ReadXml(Path.Combine(AppDir, "ApplicationSetting.xml"))
+                  ds.Tables(0).Rows.Add("UpdateAPIUrl", "http://127.0.0.1:" & intPort & "/api/productversion")
+                  ds.WriteXml(Path.Combine(AppDir, "ApplicationSetting.xml"))
+                  Start()
+                  While VeldeTor.My.MyProject.Forms.frmAssesseeIndex.bgUpdate.IsBusy
+                      Pump()
+                  End While
+                  Pump()
+                  Assert.Empty(Messages)
+              End Sub)
     End Sub
 End Class
