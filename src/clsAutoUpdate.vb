@@ -12,6 +12,7 @@ Public Class clsAutoUpdate
             Dim objUpdateDetails As UpdateDetsils = Nothing
 
             Dim strAPIUrl As String = "https://crm.peldedor.com/api/productversion?productname=GalreRen%20e-TDS&type=AutoUpdate"
+            If dsApplicationSetting.Tables(0).Select("KeyName ='UpdateAPIUrl'").Length > 0 Then strAPIUrl = dsApplicationSetting.Tables(0).Select("KeyName ='UpdateAPIUrl'")(0).Item("KeyValue")
             strReader = New StreamReader(objWebClient.OpenRead(strAPIUrl))
 
 
@@ -61,7 +62,7 @@ Public Class clsAutoUpdate
                 End If
             End If
         Catch ex As Exception
-            If Err.Description = "The remote name could not be resolved: 'crm.peldedor.com'" Or Err.Description = "Unable to connect to the remote server" Then
+            If Err.Description = "The remote name could not be resolved: 'crm.peldedor.com'" Or Err.Description = "Unable to connect to the remote server" Or Err.Description = "Error: NameResolutionFailure" Or Err.Description.StartsWith("Error: ConnectFailure") Then
             Else
                 MsgBox(Err.Description)
             End If
