@@ -219,7 +219,7 @@ Partial Public Class frmForm26QB
         cmdSave.Parameters.AddWithValue("TransfereePANCatagory", cboTransfereePANCategory.Text)
         cmdSave.Parameters.AddWithValue("TransfereeName", txtTransfereeFullName.Text)
         cmdSave.Parameters.AddWithValue("MoreThanOneTransferee", cboTransferee.Text)
-        cmdSave.Parameters.AddWithValue("TransfereePremises", Val(txtTransfereePremises.Text))
+        cmdSave.Parameters.AddWithValue("TransfereePremises", txtTransfereePremises.Text)
         cmdSave.Parameters.AddWithValue("TransfereeFlat", txtTransfereeFlat.Text)
         cmdSave.Parameters.AddWithValue("TransfereeRoad", txtTransfereeRoad.Text)
         cmdSave.Parameters.AddWithValue("TransfereeCity", txtTransfereeCity.Text)
@@ -254,11 +254,14 @@ Partial Public Class frmForm26QB
         cmdSave.Parameters.AddWithValue("Lumpsum", cboLumpsum.Text)
         cmdSave.Parameters.AddWithValue("DepositDate", txtDepositDate.Text)
         ' Simultaneous is tested first, so if both boxes are ticked, 0 is saved. The report marks
-        ' only chkSetax in the same case.
+        ' only chkSetax in the same case. With neither ticked a null is saved, so every later
+        ' positional value keeps its place.
         If chkSimultaneousetax.Checked = True Then
             cmdSave.Parameters.AddWithValue("paymentmode", 0)
         ElseIf chketaxPayment.Checked = True Then
             cmdSave.Parameters.AddWithValue("paymentmode", 1)
+        Else
+            cmdSave.Parameters.AddWithValue("paymentmode", DBNull.Value)
         End If
 
         cmdSave.Parameters.AddWithValue("TotalAmtPaid", Val(txtTotalAmtPaid.Text))
@@ -293,7 +296,7 @@ L1:
         For i As Integer = 0 To sprPaymentDetails_Sheet1.NonEmptyRowCount - 1
             ' SrNo numbers the rows from 1 in grid order, which is the same order the report slots
             ' use.
-            strQuery = "insert into [Form 26QB Details] (AssesseeNo,FY,ForMonth,SrNo,AmtPaid,DateOfPayment,Rate,AmountOfTaxDeducted,DateOfDeduction)values(@AssesseeNo,@FY,@ForMonth,@SrNo,@AmtPaid,@DateOfPayment,@Rate,@AmountOfTaxDeducted,@DateOfDeduction)"
+            strQuery = "insert into [Form 26QB Details] (AssesseeNo,FY,ForMonth,SrNo,AmtPaid,DateOfPayment,Rate,AmountOfTaxDeducted,DateOfDeduction,TransfereePAN,TransferorPAN)values(@AssesseeNo,@FY,@ForMonth,@SrNo,@AmtPaid,@DateOfPayment,@Rate,@AmountOfTaxDeducted,@DateOfDeduction,@TransfereePAN,@TransferorPAN)"
 
             ' The connection is checked before every row, so this save works even if cnChallan was
             ' closed beforehand.

@@ -23,7 +23,7 @@ Partial Public Class frmForm26QB
         ' With no matching row nothing is touched, and every field keeps whatever it held before.
         ' When several rows match, only the first is used.
         If TP2.Rows.Count > 0 Then
-            If Val(TP2.Rows(0)("TaxApplicableCode").ToString = 0) Then
+            If Val(TP2.Rows(0)("TaxApplicableCode").ToString) = 1 Then
                 optMajor1.Checked = True
             Else
                 optMajor2.Checked = True

@@ -18,10 +18,10 @@ Partial Public Class frmForm26QB
         sprPaymentDetails_Sheet1.RowCount = 0
         sprPaymentDetails_Sheet1.RowCount = 2
 
-        ' Rows come from the challan chosen in cboChallanList, read as "month | buyer PAN | seller
-        ' PAN"; text with fewer than three parts throws here. Single quotes are doubled so that a
-        ' quote in a value cannot end the SQL literal.
-        strSQLTDSDetails = "Select * From [Form 26QB Details] Where AssesseeNo = " & lnAssesseeNo.ToString & " And FY ='" & Replace(lblFY.Text, "'", "''") & "' And ForMonth='" & Replace(Trim(cboChallanList.Text.Split("|")(0)), "'", "''") & "' And TransfereePAN='" & Replace(Trim(cboChallanList.Text.Split("|")(1)), "'", "''") & "' And TransferorPAN='" & Replace(Trim(cboChallanList.Text.Split("|")(2)), "'", "''") & "'"
+        ' Rows come from the challan on the form, keyed as Save and the import write them: month
+        ' and both PANs (LoadForm26QB has filled these from the challan chosen in cboChallanList).
+        ' Single quotes are doubled so that a quote in a value cannot end the SQL literal.
+        strSQLTDSDetails = "Select * From [Form 26QB Details] Where AssesseeNo = " & lnAssesseeNo.ToString & " And FY ='" & Replace(lblFY.Text, "'", "''") & "' And ForMonth='" & Replace(cboMonth.Text, "'", "''") & "' And TransfereePAN='" & Replace(txtTransfereePAN.Text, "'", "''") & "' And TransferorPAN='" & Replace(txtTransferorPAN.Text, "'", "''") & "'"
         dtTDSDetails = GetTable(strSQLTDSDetails)
         If dtTDSDetails.Rows.Count > 0 Then
             For intRow = 0 To dtTDSDetails.Rows.Count - 1
@@ -49,7 +49,7 @@ Partial Public Class frmForm26QB
     End Sub
 
     'To Load the Form
-    Private Sub frmForm26QB_Load(sender As Object, e As EventArgs)
+    Private Sub frmForm26QB_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.MdiParent = frmMDIParent
 
         cboTransfereeState.Items.AddRange(arrStateList)

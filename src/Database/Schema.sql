@@ -77,7 +77,7 @@ CREATE TABLE [Form 26QB] (
   TransfereePANCatagory TEXT,
   TransfereeName        TEXT,
   MoreThanOneTransferee TEXT,
-  TransfereePremises    DOUBLE,
+  TransfereePremises    TEXT,
   TransfereeFlat        TEXT,
   TransfereeRoad        TEXT,
   TransfereeCity        TEXT,
