@@ -39,6 +39,9 @@ Partial Public Class frmForm26QB
         lnLongMonth = 0
         lnTotalInterest = 0
         lnCurrentLoading = -1
+        ' Rows of an earlier calculation are cleared first.
+        sprInterest_Sheet1.RowCount = 0
+        sprInterest_Sheet1.RowCount = 5
         ' NonEmptyRowCount limits the loop to rows that hold data, so trailing blank grid rows are
         ' never read. Column 3 is the amount, column 1 the payment date and column 4 the deduction
         ' date.
@@ -56,6 +59,26 @@ Partial Public Class frmForm26QB
             strDepositedDate = txtDepositDate.Text
 
             dblBalance = 0
+            ' Section 201(1A): 1% a month or part of a month from the date of payment, when the tax
+            ' was deductible, to the date of deduction; and 1.5% a month or part of a month from
+            ' the date of deduction to the date of deposit, when the deposit is later than its due
+            ' date, 30 days from the end of the month of deduction. A month runs from a date to the
+            ' same date of the next month, and days left over count as one more month.
+            If IsDate(strPaymentDate) And IsDate(strDeductionDate) Then
+                strPayMonth = DateSerial(CDate(strDeductionDate).Year, CDate(strDeductionDate).Month + 1, 0).AddDays(30).ToString("dd/MM/yyyy")
+                Do While CDate(strPaymentDate).AddMonths(lnTotalDays) < CDate(strDeductionDate)
+                    lnTotalDays = lnTotalDays + 1
+                Loop
+                If CDate(strDepositedDate) > CDate(strPayMonth) Then
+                    Do While CDate(strDeductionDate).AddMonths(lnTotalInterestDays) < CDate(strDepositedDate)
+                        lnTotalInterestDays = lnTotalInterestDays + 1
+                    Loop
+                End If
+                ' The interest at 1% and at 1.5% fill columns 9 and 10, their sum column 11.
+                lnInterestRate = Math.Round(lnTDSAmount * 0.01 * lnTotalDays, 0)
+                lnTaxAmount = Math.Round(lnTDSAmount * 0.015 * lnTotalInterestDays, 0)
+                dblBalance = lnInterestRate + lnTaxAmount
+            End If
 
             If dblBalance > 0 Then
                 ' The interest sheet gains a row whenever the write position comes within three
@@ -70,7 +93,7 @@ Partial Public Class frmForm26QB
                 sprInterest_Sheet1.Cells(iNextPaymentRowIndex, 2).Text = Val(sprPaymentDetails_Sheet1.Cells(iRowIndex, 3).Value) 'AmountOfPayment
                 sprInterest_Sheet1.Cells(iNextPaymentRowIndex, 3).Text = sprPaymentDetails_Sheet1.Cells(iRowIndex, 1).Text 'Payment Date
                 sprInterest_Sheet1.Cells(iNextPaymentRowIndex, 4).Text = sprPaymentDetails_Sheet1.Cells(iRowIndex, 4).Text  'Deduction Date
-                sprInterest_Sheet1.Cells(iNextPaymentRowIndex, 5).Text = strPayMonth 'Interest Calculation Month
+                sprInterest_Sheet1.Cells(iNextPaymentRowIndex, 5).Text = strPayMonth 'Due Date for TDS to be deposited
                 sprInterest_Sheet1.Cells(iNextPaymentRowIndex, 6).Text = strDepositedDate 'Tax Deposited
                 sprInterest_Sheet1.Cells(iNextPaymentRowIndex, 7).Text = lnTotalDays
                 sprInterest_Sheet1.Cells(iNextPaymentRowIndex, 8).Text = lnTotalInterestDays
@@ -126,7 +149,7 @@ Partial Public Class frmForm26QB
             Exit Sub
         End If
         Dim strSql As String, lnRowCount As Long = 1, strData As String
-        Dim strTable As String = "TDS_Form26QBDetails", strFields() As String, iFieldCount As Integer
+        Dim strTable As String = "[Form 26QB Details]", strFields() As String, iFieldCount As Integer
         Dim dt As DataTable
         ReDim strFields(100)
         dt = New DataTable()
@@ -136,8 +159,8 @@ Partial Public Class frmForm26QB
 
             If lnRowCount = 1 Then
                 ' Clear Existing Table
-                strSql = "Delete From TDS_Form26QBDetails Where AssesseeNo = " & lnAssesseeNo.ToString &
-                    " And FY ='" & Replace(lblFY.Text, "'", "''") & "' And ForMonth='" & Replace(cboMonth.Text, "'", "''") & "' "
+                strSql = "Delete From [Form 26QB Details] Where AssesseeNo = " & lnAssesseeNo.ToString &
+                    " And FY ='" & Replace(lblFY.Text, "'", "''") & "' And ForMonth='" & Replace(cboMonth.Text, "'", "''") & "' And TransfereePAN='" & Replace(txtTransfereePAN.Text, "'", "''") & "' And TransferorPAN='" & Replace(txtTransferorPAN.Text, "'", "''") & "'"
                 RunSql(strSql)
             End If
             ' Blank lines are skipped but still counted, so the header rule above depends only on
@@ -147,8 +170,8 @@ Partial Public Class frmForm26QB
                 ' carries the column layout the new rows need.
                 If lnRowCount = 2 Then
                     ' Select Vacant Table Structure
-                    strSql = "Select * From TDS_Form26QBDetails Where AssesseeNo = " & lnAssesseeNo.ToString &
-                        " And FY ='" & Replace(lblFY.Text, "'", "''") & "' And ForMonth='" & Replace(cboMonth.Text, "'", "''") & "' "
+                    strSql = "Select * From [Form 26QB Details] Where AssesseeNo = " & lnAssesseeNo.ToString &
+                        " And FY ='" & Replace(lblFY.Text, "'", "''") & "' And ForMonth='" & Replace(cboMonth.Text, "'", "''") & "' And TransfereePAN='" & Replace(txtTransfereePAN.Text, "'", "''") & "' And TransferorPAN='" & Replace(txtTransferorPAN.Text, "'", "''") & "'"
                     dt = GetTable(strSql)
                 End If
                 strFields = Split(strData, vbTab)
@@ -164,6 +187,8 @@ Partial Public Class frmForm26QB
                     dr("AssesseeNo") = lnAssesseeNo.ToString
                     dr("FY") = lblFY.Text
                     dr("ForMonth") = cboMonth.Text
+                    dr("TransfereePAN") = txtTransfereePAN.Text
+                    dr("TransferorPAN") = txtTransferorPAN.Text
 
                     dr("AmtPaid") = Val(strFields(0).ToString.Trim)
 
