@@ -135,17 +135,6 @@ CREATE TABLE [Form 26QB Details] (
   TransferorPAN       TEXT COLLATE NOCASE
 );
 
-CREATE TABLE TDS_Form26QBDetails (
-  AssesseeNo          INTEGER,
-  FY                  TEXT COLLATE NOCASE,
-  ForMonth            TEXT COLLATE NOCASE,
-  AmtPaid             DOUBLE,
-  DateOfPayment       TEXT,
-  Rate                DOUBLE,
-  AmountOfTaxDeducted DOUBLE,
-  DateOfDeduction     TEXT
-);
-
 CREATE TABLE Margin (
   ID   INTEGER PRIMARY KEY,
   Form TEXT COLLATE NOCASE,
