@@ -64,7 +64,7 @@ Public Class clsLicenseDtls
                 Dim row() As DataRow
 
                 'IF NOT BLANK OR NETWORK HAS BEEN RUN FROM THIS MACHINE
-                If String.IsNullOrEmpty(ServerMachineName) Or ServerMachineName.Trim.ToUpper = Environment.MachineName Then
+                If String.IsNullOrEmpty(ServerMachineName) Or ServerMachineName.Trim.ToUpper = Environment.MachineName.ToUpper Then
 
                     'IF DIRECTORY IS NOT SHARED
                     If dtReg.Select("SiteKey='" & strThisMachineSiteKey & "'").Length > 0 Then 'SELECTING OUR SITEKEY FROM OUR LICENSE FILE
@@ -341,7 +341,7 @@ Public Class clsLicenseDtls
                         End If
                     End If
                 End If
-            ElseIf String.IsNullOrEmpty(ServerMachineName) Or ServerMachineName.Trim.ToUpper = Environment.MachineName Then
+            ElseIf String.IsNullOrEmpty(ServerMachineName) Or ServerMachineName.Trim.ToUpper = Environment.MachineName.ToUpper Then
                 ' CHECKING LICENSE VIA SITEKEY WHEN NO REGISTRATION IS STORED
                 'IF THERE IS NO GIVEN SERVER MACHINE NAME ,I.E IS A WORKSTATION
                 Dim siteKey As String = strThisMachineSiteKey.ToString
