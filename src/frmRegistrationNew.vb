@@ -57,7 +57,11 @@ Public Class frmRegistrationNew
         GroupBox2.Location = GroupBox3.Location
         GroupBox2.Size = GroupBox3.Size
 
-        loadLicenseProductDetails()
+        Try
+            loadLicenseProductDetails()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
 
     End Sub
 
@@ -103,7 +107,11 @@ Public Class frmRegistrationNew
     End Sub
 
     Private Sub btnResetPassword_Click(sender As Object, e As EventArgs) Handles btnResetPassword.Click
-        System.Diagnostics.Process.Start("https://crm.vendor.example/CRM/CrmResetPassword?UserID=" & txtRegisteredUserID.Text)
+        Try
+            System.Diagnostics.Process.Start("https://crm.vendor.example/CRM/CrmResetPassword?UserID=" & txtRegisteredUserID.Text)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     Private Sub btnImportLicense_Click(sender As Object, e As EventArgs) Handles btnImportLicense.Click
@@ -133,7 +141,12 @@ Public Class frmRegistrationNew
         If Not IsNothing(oRegDet) AndAlso Not String.IsNullOrEmpty(oRegDet.EncLicDetail) Then
             Dim decSiteKey As String = strServerBondSiteKey
 
-            Dim oLicDetail As LicenseDetailsV2 = JsonConvert.DeserializeObject(Of LicenseDetailsV2)(TPCrypto.AesDecryptBase64ToUTF8(oRegDet.EncLicDetail.Substring(3), decSiteKey))
+            Dim oLicDetail As LicenseDetailsV2 = Nothing
+            Try
+                oLicDetail = JsonConvert.DeserializeObject(Of LicenseDetailsV2)(TPCrypto.AesDecryptBase64ToUTF8(oRegDet.EncLicDetail.Substring(3), decSiteKey))
+            Catch ex As Exception
+                MsgBox(ex.Message)
+            End Try
 
             Dim flgFYAY As Boolean = False
 
@@ -196,7 +209,7 @@ Public Class frmRegistrationNew
                 txtSiteKey.Text = decSiteKey
                 txtLocation.Text = oLicDetail.LO
 
-                If dtRegster.Select("UserID ='" & SqlText(txtRegisteredUserID.Text) & "' And Location='" & SqlText(LicenseLocation) & "' And SiteKey='" & SqlText(LicenseSiteKey) & "'").Length > 0 Then
+                If dtRegster.Select("UserID ='" & SqlText(txtRegisteredUserID.Text) & "' And UserLocation='" & SqlText(LicenseLocation) & "' And SiteKey='" & SqlText(LicenseSiteKey) & "'").Length > 0 Then
                     strsql = "Update RegistrationDetails Set LicenseComputerName ='" & SqlText(strComputer) & "', SiteKeyComputerName='" & SqlText(Environment.MachineName) & "', LicenseKey='" & SqlText(oRegDet.EncLicDetail) & "', BlockLicense=" & IIf(oLicDetail.IsLicenseBlocked = True, 1, 0) & ", IsMultiuser =" & IIf(oLicDetail.IsMultiuser = True, 1, 0) & " Where UserID ='" & SqlText(txtRegisteredUserID.Text) & "' And UserLocation='" & SqlText(LicenseLocation) & "' And SiteKey='" & SqlText(LicenseSiteKey) & "'"
                 Else
                     strsql = "Insert into RegistrationDetails(UserID,UserLocation,UserPassword,LicenseComputerName,SiteKeyComputerName,SiteKey,LicenseKey,BlockLicense,IsMultiuser) " &
