@@ -16,7 +16,7 @@ Module Report
         '============================
         Dim strSql As String
         ' Quotes are doubled so a form name such as O'Neil stays inside the SQL literal.
-        strSql = "Select * From TDS_Margin Where Form ='" & Replace(strForm, "'", "''") & "'"
+        strSql = "Select * From Margin Where Form ='" & Replace(strForm, "'", "''") & "'"
         Dim Reader As OleDb.OleDbDataReader
         Reader = GetReader(strSql)
         ' Only the first matching row is read; a form with no stored row gets margins of 0, 0.

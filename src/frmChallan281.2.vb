@@ -1,7 +1,7 @@
 Partial Public Class frmChallan281
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmChallan281_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmChallan281_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         MdiParent = frmMDIParent
         Me.BackColor = frmAssesseeIndex.BackColor
@@ -20,10 +20,11 @@ Partial Public Class frmChallan281
         'Load Customized List
         LoadList()
 
-        ' A new Short is 0, so both margin boxes start at "0".
+        ' The margins saved for this challan are read back; with none saved both boxes show "0".
         Dim shortTemp As Short
-        txtLeft.Text = shortTemp
         Dim shorttemp1 As Short
+        GetMargin("Challan281", shortTemp, shorttemp1)
+        txtLeft.Text = shortTemp
         txtTop.Text = shorttemp1
         ' Cleared after the margin boxes are written, so loading ends with no margin change
         ' flagged.

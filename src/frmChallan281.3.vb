@@ -6,9 +6,11 @@ Partial Public Class frmChallan281
     ''' <summary>
     ''' Every entry starts with a three-character code, then the section, then the description.
     ''' Populate281 reads the first three characters as the printed code, so new entries must keep
-    ''' that layout.
+    ''' that layout. The customise panel (sprList) lists every entry; once a customised list is
+    ''' saved for the assessee, only its codes stay in the combo.
     ''' </summary>
     Private Sub FillNatureOfPayment()
+        cboNatureOfPayment.Items.Clear()
         cboNatureOfPayment.Items.Add("92A - 192   - Payment to Govt. Employees other than Union Government Employee")
         cboNatureOfPayment.Items.Add("92A - 192   - Payment to Govt. Employees other than Union Government Employee")
         cboNatureOfPayment.Items.Add("92B - 192   - Payment of Employees other than Govt. Employees")
@@ -65,13 +67,32 @@ Partial Public Class frmChallan281
         cboNatureOfPayment.Items.Add("6CO - 206C -  TCS on foreign remittance")
         cboNatureOfPayment.Items.Add("6CP - 206C -  TCS on Sales of Goods")
         cboNatureOfPayment.Items.Add("94O - 194O -  TDS on E-commerce transations")
+
+        DataGateway.CheckDatabaseConnection()
+        Dim cmdCustom As New OleDb.OleDbCommand("Select SectionCode From TDS_ChallanCustomList Where AssesseeNo=?", cnChallan)
+        cmdCustom.Parameters.AddWithValue("AssesseeNo", Val(lblAssesseeNo.Text))
+        Dim lstCustom As New List(Of String)
+        Dim rdCustom As OleDb.OleDbDataReader = cmdCustom.ExecuteReader()
+        While rdCustom.Read
+            lstCustom.Add(rdCustom("SectionCode").ToString)
+        End While
+        rdCustom.Close()
+        sprList_Sheet1.RowCount = cboNatureOfPayment.Items.Count
+        For i As Integer = cboNatureOfPayment.Items.Count - 1 To 0 Step -1
+            Dim strCode As String = cboNatureOfPayment.Items(i).ToString.Substring(0, 3)
+            Dim blnListed As Boolean = lstCustom.Contains(strCode)
+            sprList_Sheet1.Cells(i, 0).Value = blnListed
+            sprList_Sheet1.Cells(i, 1).Text = strCode
+            sprList_Sheet1.Cells(i, 2).Text = cboNatureOfPayment.Items(i).ToString
+            If lstCustom.Count > 0 And Not blnListed Then cboNatureOfPayment.Items.RemoveAt(i)
+        Next
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 
-    Private Sub btnEPayment_Click(sender As Object, e As EventArgs)
+    Private Sub btnEPayment_Click(sender As Object, e As EventArgs) Handles btnEPayment.Click
         ' With an expired demo licence, a message is shown and e-payment is not started.
         If LicenseType = GalreRen_TDS.License_Type.DEMO_EXPIRED Then
             MsgBox("Demo Version Expired.Challan will be completly filled with master data for e-Payment." + vbCrLf +

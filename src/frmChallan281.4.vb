@@ -22,7 +22,7 @@ Partial Public Class frmChallan281
                 mskChallanDate.Text = "__/__/____"
             End If
 
-            If tblChallan.Rows(0)("TaxApplicable").ToString = 0 Then
+            If tblChallan.Rows(0)("TaxApplicable").ToString = "0" Then
                 radCompany.Checked = True
             Else
                 radNonCompany.Checked = True
@@ -41,7 +41,9 @@ Partial Public Class frmChallan281
                 cboNatureOfPayment.SelectedIndex = -1
             End If
 
-            cboNatureOfPayment.Text = IIf(IsDBNull(tblChallan.Rows(0)("TypeOfPayment")) = True, "", tblChallan.Rows(0)("TypeOfPayment"))
+            ' The bare code is shown only when no listed item starts with it, so the selected item
+            ' (and the code SaveChallan takes from it) is kept.
+            If cboNatureOfPayment.SelectedIndex = -1 Then cboNatureOfPayment.Text = IIf(IsDBNull(tblChallan.Rows(0)("TypeOfPayment")) = True, "", tblChallan.Rows(0)("TypeOfPayment"))
             txtIncomeTax.Text = Val(IIf(IsDBNull(tblChallan.Rows(0)("IncomeTax")) = True, 0, tblChallan.Rows(0)("IncomeTax"))).ToString
             txtSurcharge.Text = Val(IIf(IsDBNull(tblChallan.Rows(0)("Surcharge")) = True, 0, tblChallan.Rows(0)("Surcharge"))).ToString
             txtEduCess.Text = CStr(Val(IIf(IsDBNull(tblChallan.Rows(0)("EducationCess")) = True, 0, tblChallan.Rows(0)("EducationCess"))))
@@ -370,7 +372,7 @@ Partial Public Class frmChallan281
     Private Sub btnPrintCheque_MouseLeave(sender As Object, e As EventArgs) Handles btnPrintCheque.MouseLeave
     End Sub
 
-    Private Sub btnEPayment_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub btnEPayment_MouseEnter(sender As Object, e As EventArgs) Handles btnEPayment.MouseEnter
     End Sub
 
     Private Sub btnClose_MouseHover(sender As Object, e As EventArgs) Handles btnClose.MouseHover
@@ -379,7 +381,7 @@ Partial Public Class frmChallan281
     Private Sub btnClose_MouseLeave(sender As Object, e As EventArgs) Handles btnClose.MouseLeave
     End Sub
 
-    Private Sub btnEPaymentWeb_Click(sender As Object, e As EventArgs)
+    Private Sub btnEPaymentWeb_Click(sender As Object, e As EventArgs) Handles btnEPaymentWeb.Click
         ' An expired demo licence gets only a message; every other licence type opens the payment
         ' page.
         If GalreRen_TDS.LicenseType = GalreRen_TDS.License_Type.DEMO_EXPIRED Then

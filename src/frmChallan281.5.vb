@@ -35,7 +35,7 @@ Partial Public Class frmChallan281
         End If
     End Sub
     Private Sub btnRefresh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
-
+        FillCombo()
     End Sub
 
     Private Sub btnRefresh_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRefresh.MouseHover

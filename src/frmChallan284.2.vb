@@ -79,10 +79,10 @@ Partial Public Class frmChallan284
         LoadList()
 
         Dim sngMargin As Short
-        sngMargin = 0
+        GetMargin("Challan284", sngMargin, 0)
         txtLeft.Text = CInt(sngMargin)
 
-        sngMargin = 0
+        GetMargin("Challan284", 0, sngMargin)
         txtTop.Text = CInt(sngMargin)
 
         blnMarginChange = False '' reset

@@ -42,10 +42,11 @@ Partial Public Class frmChallan285
         ResetChallan()
         LoadList()
 
-        ' Both Short variables are never assigned, so the margin boxes start at "0".
+        ' The margins saved for this challan are read back; with none saved both boxes show "0".
         Dim shtLeft As Short
-        txtLeft.Text = shtLeft
         Dim shtTop As Short
+        GetMargin("Challan285", shtLeft, shtTop)
+        txtLeft.Text = shtLeft
         txtTop.Text = shtTop
 
 

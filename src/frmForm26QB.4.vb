@@ -75,11 +75,12 @@ Partial Public Class frmForm26QB
         lblFY.Text = frmAssesseeIndex.cboFY.Text
         cboMonth.Text = MonthName(Date.Today.Month, True)
 
-        ' An Int16 set to Nothing is 0, so both margin boxes start at 0.
+        ' The margins saved for this form are read back; with none saved both boxes show 0.
         Dim X As Int16 = Nothing
+        Dim Y As Int16 = Nothing
+        GetMargin("Form26QB", X, Y)
         txtLeft.Text = X
 
-        Dim Y As Int16 = Nothing
         txtTop.Text = Y
 
         ' Filling the margin boxes raised TextChanged and set the flag; resetting it keeps these

@@ -73,6 +73,21 @@ Namespace CrystalDecisions.CrystalReports.Engine
             End Get
         End Property
 
+        ''' <summary>
+        ''' Prints the report's pages through System.Drawing.Printing on PrintOptions.PrinterName (the
+        ''' default printer when empty): nCopies copies, pages startPageN to endPageN (0, 0 for all).
+        ''' Where no printer is installed, the platform's printing refuses the job and its error is thrown.
+        ''' </summary>
+        Public Sub PrintToPrinter(ByVal nCopies As Integer, ByVal collated As Boolean, ByVal startPageN As Integer, ByVal endPageN As Integer)
+            If Not IsLoaded Then Throw New InvalidOperationException("No report is loaded.")
+            Using printDoc As Global.System.Drawing.Printing.PrintDocument = Global.CrystalDecisions.Windows.Forms.ReportPage.CreatePrintDocument(Me, startPageN, endPageN)
+                If m_PrintOptions.PrinterName <> "" Then printDoc.PrinterSettings.PrinterName = m_PrintOptions.PrinterName
+                printDoc.PrinterSettings.Copies = CShort(Math.Max(1, nCopies))
+                printDoc.PrinterSettings.Collate = collated
+                printDoc.Print()
+            End Using
+        End Sub
+
         Friend ReadOnly Property IsLoaded() As Boolean
             Get
                 Return m_Definition IsNot Nothing
@@ -221,6 +236,8 @@ Namespace CrystalDecisions.CrystalReports.Engine
 
         Public Property PaperSize() As PaperSize = PaperSize.DefaultPaperSize
         Public Property PaperOrientation() As PaperOrientation = PaperOrientation.Portrait
+        ''' <summary>The printer PrintToPrinter uses; "" is the default printer.</summary>
+        Public Property PrinterName() As String = ""
 
         Public Sub ApplyPageMargins(ByVal margins As PageMargins)
             m_Margins = margins

@@ -215,8 +215,11 @@ Namespace CrystalDecisions.Windows.Forms
             Return -1
         End Function
 
-        ''' <summary>A print job for the report's pages on the report's paper and orientation.</summary>
-        Friend Function CreatePrintDocument(ByVal doc As ReportDocument) As PrintDocument
+        ''' <summary>
+        ''' A print job for the report's pages on the report's paper and orientation; with a first and
+        ''' last page number (1-based, 0 for none) only those pages reach the printer.
+        ''' </summary>
+        Friend Function CreatePrintDocument(ByVal doc As ReportDocument, Optional ByVal firstPage As Integer = 0, Optional ByVal lastPage As Integer = 0) As PrintDocument
             Dim printDoc As New PrintDocument
             printDoc.DocumentName = doc.Title
             printDoc.OriginAtMargins = False
@@ -225,12 +228,25 @@ Namespace CrystalDecisions.Windows.Forms
             End If
             printDoc.DefaultPageSettings.Landscape = (doc.PrintOptions.PaperOrientation = PaperOrientation.Landscape)
             Dim nextIndex As Integer = 0
-            AddHandler printDoc.BeginPrint, Sub(sender As Object, e As PrintEventArgs) nextIndex = 0
+            Dim pageNo As Integer = 0
+            AddHandler printDoc.BeginPrint, Sub(sender As Object, e As PrintEventArgs)
+                                                nextIndex = 0
+                                                pageNo = 0
+                                            End Sub
             AddHandler printDoc.PrintPage,
                 Sub(sender As Object, e As PrintPageEventArgs)
+                    ' Pages before the first wanted one are laid out on a scratch picture only.
+                    Do While pageNo + 1 < firstPage AndAlso nextIndex >= 0
+                        Using scratch As New Bitmap(1, 1), g As Graphics = Graphics.FromImage(scratch)
+                            g.PageUnit = GraphicsUnit.Display
+                            nextIndex = DrawPage(g, doc, PointF.Empty, nextIndex)
+                        End Using
+                        pageNo += 1
+                    Loop
                     ' Printer graphics use hundredths of an inch, the unit of the layout.
-                    nextIndex = DrawPage(e.Graphics, doc, New PointF(-e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY), nextIndex)
-                    e.HasMorePages = (nextIndex >= 0)
+                    If nextIndex >= 0 Then nextIndex = DrawPage(e.Graphics, doc, New PointF(-e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY), nextIndex)
+                    pageNo += 1
+                    e.HasMorePages = (nextIndex >= 0) AndAlso (lastPage <= 0 OrElse pageNo < lastPage)
                 End Sub
             Return printDoc
         End Function
