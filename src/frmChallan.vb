@@ -7,6 +7,13 @@ Imports FarPoint.Win.Spread.CellType.CheckBoxCellType
 ''' </summary>
 Public Class frmChallan
 
+    ' Under Mono, setting MdiParent in Load (while the window is first being shown) re-creates the
+    ' window and never returns; setting it just before, as the shell's challan menus do, does not.
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        If value AndAlso MdiParent Is Nothing Then MdiParent = frmMDIParent
+        MyBase.SetVisibleCore(value)
+    End Sub
+
     Private Sub frmChallan_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.MdiParent = frmMDIParent
         Me.BackColor = frmAssesseeIndex.BackColor
@@ -98,8 +105,8 @@ Public Class frmChallan
         For i = 0 To sprChallanDetails1_Sheet1.NonEmptyRowCount - 1
             ' The same tax code means different text under each challan number, for example 0020
             ' under 280 and under 281. Codes are matched as text, so leading zeros count. Codes
-            ' not listed are shown unchanged.
-            Select Case sprChallanDetails1_Sheet1.Cells(i, 1).Text
+            ' not listed are shown unchanged. The challan forms store the number as "ITNS281".
+            Select Case sprChallanDetails1_Sheet1.Cells(i, 1).Text.Replace("ITNS", "")
                 Case "280"
                     Select Case sprChallanDetails1_Sheet1.Cells(i, 6).Text
                         Case "0020"
@@ -122,10 +129,11 @@ Public Class frmChallan
                             sprChallanDetails1_Sheet1.Cells(i, 7).Text = "Tax on Distributed Income to Unit Holders"
                     End Select
                 Case "281"
+                    ' The 281 and 284 forms store 0 (company) or 1 (other) for the head.
                     Select Case sprChallanDetails1_Sheet1.Cells(i, 6).Text
-                        Case "0020"
+                        Case "0020", "0"
                             sprChallanDetails1_Sheet1.Cells(i, 6).Text = "COMPANY DEDUCTEES"
-                        Case "0021"
+                        Case "0021", "1"
                             sprChallanDetails1_Sheet1.Cells(i, 6).Text = "NON COMPANY DEDUCTEES"
                     End Select
                     Select Case sprChallanDetails1_Sheet1.Cells(i, 7).Text
@@ -161,9 +169,9 @@ Public Class frmChallan
                     End Select
                 Case "284"
                     Select Case sprChallanDetails1_Sheet1.Cells(i, 6).Text
-                        Case "0020"
+                        Case "0020", "0"
                             sprChallanDetails1_Sheet1.Cells(i, 6).Text = "INCOME TAX ON COMPANIES"
-                        Case "0021"
+                        Case "0021", "1"
                             sprChallanDetails1_Sheet1.Cells(i, 6).Text = "INCOME TAX (OTHER THAN COMPANIES)"
                     End Select
                     Select Case sprChallanDetails1_Sheet1.Cells(i, 7).Text

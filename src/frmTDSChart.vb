@@ -3,6 +3,13 @@ Imports FarPoint.Win.Spread
 Partial Public Class frmTDSChart
     Inherits System.Windows.Forms.Form
 
+    ' Under Mono, setting MdiParent in Load (while the window is first being shown) re-creates the
+    ' window and never returns; setting it just before, as the shell's challan menus do, does not.
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        If value AndAlso MdiParent Is Nothing Then MdiParent = frmMDIParent
+        MyBase.SetVisibleCore(value)
+    End Sub
+
     ''' <summary>
     ''' Setting MdiParent here, before the form is first shown, is what puts the charts inside the
     ''' main window.
