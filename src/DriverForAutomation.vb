@@ -10,7 +10,6 @@ Imports OpenQA.Selenium.Support.UI
 
 Public Class DriverForAutomation
 
-    Dim services As ChromeDriverService = ChromeDriverService.CreateDefaultService(Application.StartupPath, "chromedriver.exe")
     Dim driver As RemoteWebDriver = Nothing
     Dim browserName As String = ""
     Sub New(ByVal strBrowser As String)
@@ -868,7 +867,8 @@ Public Class DriverForAutomation
     Public Function Url() As String
         Try
             If strWebbrowser = "Chrome" Then
-                Dim proc() = Process.GetProcessesByName("chrome")
+                ' Debian's build of the browser runs as "chromium".
+                Dim proc() = Process.GetProcessesByName(If(Environment.OSVersion.Platform = PlatformID.Unix, "chromium", "chrome"))
                 Dim proc1() = Process.GetProcessesByName("chromedriver")
                 ' With no session id, the driver processes for the browser are killed first, then
                 ' Quit is attempted on the same driver.

@@ -8,6 +8,14 @@ runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tool
 cp "$runner"/* "$out"/
 # The explorer stand-in is on the PATH, as in the start command.
 export PATH="$PWD/stubs/explorer:$PATH"
+# Selenium looks for chromedriver.exe beside the program: Debian's chromium-driver under that name.
+cp -L /usr/bin/chromedriver "$out/chromedriver.exe"
+# The e-payment portals' stand-in on loopback, and Chromium's setting that leads there.
+bash stubs/Portals/setup.sh "$out/portal"
+rm -f "$out/portal-record.txt"
+python3 stubs/Portals/server.py "$out/portal/portal.crt" "$out/portal/portal.key" "$out/portal-record.txt" &
+portal=$!
+trap 'kill $portal' EXIT
 cd "$out"
 # A window manager gives the windows focus, so forms get their Activated event as on a desktop.
 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" bash -c 'openbox > /dev/null 2>&1 & sleep 1; mono xunit.console.exe VeldeTor.Tests.dll -parallel none -noshadow'
