@@ -50,6 +50,23 @@ Public Class EPaymentTests
     End Sub
 
     <Fact>
+    Public Sub Challan281ChromeFillsThePortalFormWithTheTAN()
+        RunUI(Sub()
+                  Dim frm = CType(OpenForm(Function(m) m.Challan281ToolStripMenuItem1), VeldeTor.frmChallan281)
+                  frm.radCompany.Checked = True
+                  frm.radTaxPayer.Checked = True
+                  Dim rec = ChromeClick(frm.btnChromeEPayment)
+                  Assert.Contains("sendRequest(281)", rec)
+                  Assert.Equal("0020", Last(rec, "MajorHead"))
+                  Assert.Equal("200", Last(rec, "MinorHead"))
+                  Assert.Equal("12 MG ROAD", Last(rec, "Add_Line1"))
+                  Assert.Equal("CHHATISGARH", Last(rec, "Add_State"))
+                  Assert.Equal(frm.cboAY.Text.Replace("-20", "-"), Last(rec, "AssessYear"))
+                  Assert.Equal("RPRR01234A", Last(rec, "TAN"))
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Challan285IESubsequentDateAndAcknowledgementFillTheirPages()
         RunUI(Sub()
                   Dim frm = CType(OpenForm(Function(m) m.Challan285EqualizationLevyToolStrip), VeldeTor.frmChallan285)
