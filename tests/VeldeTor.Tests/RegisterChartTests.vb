@@ -10,6 +10,7 @@ Public Class RegisterChartTests
 
     Private Shared tmrDialogs As Timer
     Private Shared strSaveAs As String
+    Private Shared blnAnswerSave As Boolean
     Private Shared ReadOnly Previews As New List(Of String)
 
     ' Two taxpayers in two groups and a challan of each kind, in the shape the challan forms save.
@@ -29,9 +30,10 @@ Public Class RegisterChartTests
     End Function
 
     ' Watches for the print preview window (closes it, noting its title and page count) and the
-    ' Save dialog (types strFile and presses Save; Nothing presses Cancel), as a user would.
+    ' next Save dialog (types strFile and presses Save; Nothing presses Cancel), as a user would.
     Private Shared Sub WatchDialogs(ByVal strFile As String)
         strSaveAs = strFile
+        blnAnswerSave = True
         Previews.Clear()
         If tmrDialogs Is Nothing Then
             tmrDialogs = New Timer With {.Interval = 50}
@@ -47,7 +49,8 @@ Public Class RegisterChartTests
             If frm.Text.StartsWith("Print preview") Then
                 Previews.Add(frm.Text & " | pages " & frm.Controls.OfType(Of FlowLayoutPanel)().First().Controls.Count)
                 frm.DialogResult = DialogResult.Cancel
-            ElseIf frm.GetType().Name = "DialogForm" Then
+            ElseIf blnAnswerSave AndAlso frm.GetType().Name = "DialogForm" Then
+                blnAnswerSave = False
                 Dim dlg = frm.GetType().GetField("owner", flags).GetValue(frm)
                 Dim t = GetType(FileDialog)
                 If strSaveAs Is Nothing Then
