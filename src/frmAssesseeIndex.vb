@@ -216,7 +216,8 @@ Partial Public Class frmAssesseeIndex
         ChangeDateFormat()
 
         ' With no path, or a connection that did not open, the settings form is shown and loading
-        ' stops. The schema update, lists and licence details below are then skipped.
+        ' stops. The schema update, lists and licence details below are then skipped until Check
+        ' Connection succeeds and the shell shows the main screen afresh.
         If DBPath <> "" Then
             MakeConnection()
             If cnChallan.State <> ConnectionState.Open Then
@@ -388,7 +389,7 @@ Partial Public Class frmAssesseeIndex
         If e.KeyCode = Keys.Delete Then cboState.SelectedIndex = -1
     End Sub
 
-    Private Sub txtSTD1_Enter(sender As Object, e As EventArgs)
+    Private Sub txtSTD1_Enter(sender As Object, e As EventArgs) Handles txtSTD1.Enter
         txtSTD1.SelectAll()
     End Sub
 
@@ -623,6 +624,7 @@ Partial Public Class frmAssesseeIndex
 
         tblGroup = GetTable(strsql)
         cboGroup.Items.Clear()
+        cboGroupMain.Items.Clear()
         cboGroup.Items.Add("(All)")
         cboGroup.Items.Add("Filter")
         cboGroup.Items.Add("Mark for SMS")
