@@ -12,7 +12,11 @@ Public Class frmMDIParent
     End Sub
     Private Sub MDIParent_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        ' Application.Exit (the prompt's Yes) closes the shell again: no second prompt then.
+        If e.CloseReason = CloseReason.ApplicationExitCall Then Exit Sub
         frmAssesseeIndex.btnExit_Click(Nothing, Nothing)
+        ' Only Cancel comes back here (Yes exits, No ends): the shell stays open.
+        e.Cancel = True
     End Sub
     Private Sub MDIParent_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         blnMDILoaded = False
