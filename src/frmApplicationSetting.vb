@@ -49,6 +49,8 @@ Public Class frmApplicationSetting
                 AddUpdateApplicationSetting("DBBackupPath", txtBackupPath.Text)
                 AddUpdateApplicationSetting("ServerPCName", txtServerPCName.Text)
                 frmAssesseeIndex.LoadGroup()
+                ' A main screen whose load stopped for want of a database is shown afresh by the shell.
+                If frmAssesseeIndex.cboFY.SelectedIndex = -1 Then frmAssesseeIndex.Close() : frmMDIParent.blnMDILoaded = False
             End If
         End If
         Me.Cursor = Cursors.Default
