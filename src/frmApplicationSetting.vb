@@ -49,8 +49,9 @@ Public Class frmApplicationSetting
                 AddUpdateApplicationSetting("DBBackupPath", txtBackupPath.Text)
                 AddUpdateApplicationSetting("ServerPCName", txtServerPCName.Text)
                 frmAssesseeIndex.LoadGroup()
-                ' A main screen whose load stopped for want of a database is shown afresh by the shell.
-                If frmAssesseeIndex.cboFY.SelectedIndex = -1 Then frmAssesseeIndex.Close() : frmMDIParent.blnMDILoaded = False
+                ' A main screen whose load stopped for want of a database is shown afresh by the shell,
+                ' and reads the settings file anew.
+                If frmAssesseeIndex.cboFY.SelectedIndex = -1 Then frmAssesseeIndex.Close() : frmMDIParent.blnMDILoaded = False : dsApplicationSetting = New DataSet
             End If
         End If
         Me.Cursor = Cursors.Default

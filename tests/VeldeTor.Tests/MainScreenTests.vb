@@ -330,6 +330,7 @@ Public Class MainScreenTests
                   Assert.NotEmpty(frm.cboState.Items)
                   Assert.True(frm.txtLName.ReadOnly)
                   Assert.Equal("Assessee Count :0", frm.lblNoOfAssessee.Text)
+                  Assert.Single(VeldeTor.dsApplicationSetting.Tables(0).Select("KeyName ='DBPath'"))
               End Sub)
     End Sub
 
