@@ -118,7 +118,7 @@ Public Class clsITD
             Case "4DA"
                 driverChallan.ClickByXpath("/html/body/app-root/div[1]/div[3]/app-dashboard/app-tds-payable-by-taxpayer/div/div/div/div[3]/form/div[2]/div/div/div[2]/div/fieldset/mat-radio-group/div[8]/div/div/div[1]/div[1]/mat-radio-button")
                 Threading.Thread.Sleep(500)
-            Case "4LA"
+            Case "4LA", "94L"
                 driverChallan.ClickByXpath("/html/body/app-root/div[1]/div[3]/app-dashboard/app-tds-payable-by-taxpayer/div/div/div/div[3]/form/div[2]/div/div/div[2]/div/fieldset/mat-radio-group/div[9]/div/div/div[1]/div[1]/mat-radio-button")
                 Threading.Thread.Sleep(500)
             Case "4LB"
