@@ -305,21 +305,4 @@ Public Class Form26QBTests
     Private Sub PressKey(ByVal ctl As Control, ByVal key As Keys)
         ctl.GetType().GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, {New KeyEventArgs(key)})
     End Sub
-
-    ' Types strFile into the next file dialog that opens and presses its Open/Save button.
-    Private Sub ChooseFile(ByVal strFile As String)
-        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-                                     If f.Visible AndAlso f.GetType().Name = "DialogForm" Then
-                                         tmr.Stop()
-                                         Dim dlg = f.GetType().GetField("owner", flags).GetValue(f)
-                                         CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dlg), ComboBox).Text = strFile
-                                         CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dlg), Button).PerformClick()
-                                     End If
-                                 Next
-                             End Sub
-        tmr.Start()
-    End Sub
 End Class

@@ -118,7 +118,7 @@ Public Class LicenceTests
                   Dim frmReg = VeldeTor.My.MyProject.Forms.frmRegistrationNew
                   Dim strFile = Path.Combine(strFolder, "licence.json")
                   File.WriteAllText(strFile, "{""UserId"":""" & UserId & """,""EncLicDetail"":""V2:" & Convert.ToBase64String(New Byte(31) {}) & """}")
-                  WhenShown(Function(f) f.GetType().Name = "DialogForm", Sub(f) ChooseFile(f, strFile))
+                  ChooseFile(strFile)
 
                   frmReg.btnImportLicense.PerformClick()
                   Pump()
@@ -225,13 +225,6 @@ Public Class LicenceTests
         GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(lnk, {New LinkLabelLinkClickedEventArgs(lnk.Links(0))})
     End Sub
 
-    ' Types a file name into the file dialog and presses its Open button.
-    Private Sub ChooseFile(ByVal frm As Form, ByVal strFile As String)
-        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
-        Dim dlg = frm.GetType().GetField("owner", flags).GetValue(frm)
-        CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dlg), ComboBox).Text = strFile
-        CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dlg), Button).PerformClick()
-    End Sub
 
     Private Sub TypeAndAccept(ByVal frm As Form, ByVal strText As String)
         frm.Controls.OfType(Of TextBox)().Single().Text = strText

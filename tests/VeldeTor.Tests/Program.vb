@@ -138,6 +138,26 @@ Public Module Program
         Next
     End Sub
 
+    ' Types strFile into the next file dialog that opens and presses Open/Save, as a user picks a
+    ' file; Nothing presses Cancel.
+    Public Sub ChooseFile(ByVal strFile As String)
+        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frm = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "DialogForm")
+                                 If frm Is Nothing Then Return
+                                 tmr.Stop()
+                                 Dim dlg = frm.GetType().GetField("owner", flags).GetValue(frm)
+                                 If strFile Is Nothing Then
+                                     CType(GetType(FileDialog).GetField("cancelButton", flags).GetValue(dlg), Button).PerformClick()
+                                 Else
+                                     CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dlg), ComboBox).Text = strFile
+                                     CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dlg), Button).PerformClick()
+                                 End If
+                             End Sub
+        tmr.Start()
+    End Sub
+
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each frm In Application.OpenForms.Cast(Of Form)().ToList()
             If frm.GetType().Name = "MessageBoxForm" AndAlso frm.Visible Then

@@ -9,8 +9,6 @@ Imports Xunit
 Public Class RegisterChartTests
 
     Private Shared tmrDialogs As Timer
-    Private Shared strSaveAs As String
-    Private Shared blnAnswerSave As Boolean
     Private Shared ReadOnly Previews As New List(Of String)
 
     ' Two taxpayers in two groups and a challan of each kind, in the shape the challan forms save.
@@ -32,8 +30,7 @@ Public Class RegisterChartTests
     ' Watches for the print preview window (closes it, noting its title and page count) and the
     ' next Save dialog (types strFile and presses Save; Nothing presses Cancel), as a user would.
     Private Shared Sub WatchDialogs(ByVal strFile As String)
-        strSaveAs = strFile
-        blnAnswerSave = True
+        ChooseFile(strFile)
         Previews.Clear()
         If tmrDialogs Is Nothing Then
             tmrDialogs = New Timer With {.Interval = 50}
@@ -43,22 +40,11 @@ Public Class RegisterChartTests
     End Sub
 
     Private Shared Sub FillDialogs(ByVal sender As Object, ByVal e As EventArgs)
-        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
         For Each frm In Application.OpenForms.Cast(Of Form)().ToList()
             If Not frm.Visible Then Continue For
             If frm.Text.StartsWith("Print preview") Then
                 Previews.Add(frm.Text & " | pages " & frm.Controls.OfType(Of FlowLayoutPanel)().First().Controls.Count)
                 frm.DialogResult = DialogResult.Cancel
-            ElseIf blnAnswerSave AndAlso frm.GetType().Name = "DialogForm" Then
-                blnAnswerSave = False
-                Dim dlg = frm.GetType().GetField("owner", flags).GetValue(frm)
-                Dim t = GetType(FileDialog)
-                If strSaveAs Is Nothing Then
-                    CType(t.GetField("cancelButton", flags).GetValue(dlg), Button).PerformClick()
-                Else
-                    CType(t.GetField("fileNameComboBox", flags).GetValue(dlg), ComboBox).Text = strSaveAs
-                    CType(t.GetField("openSaveButton", flags).GetValue(dlg), Button).PerformClick()
-                End If
             End If
         Next
     End Sub
