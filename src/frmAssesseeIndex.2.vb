@@ -31,6 +31,7 @@ Partial Public Class frmAssesseeIndex
         txtCity.Text = ""
         txtDistrict.Text = ""
         mskPIN.Text = "______"
+        txtSTD1.Text = ""
         txtPhone1.Text = ""
         txtCell.Text = ""
         txtEmail1.Text = ""
@@ -109,6 +110,7 @@ Partial Public Class frmAssesseeIndex
             mskPIN.Text = IIf(IsDBNull(dr("PIN")), "", dr("PIN")).ToString
             cboState.Text = IIf(IsDBNull(dr("State")), "", dr("State")).ToString
 
+            txtSTD1.Text = IIf(IsDBNull(dr("STD")), "", dr("STD")).ToString
             txtPhone1.Text = IIf(IsDBNull(dr("Phone")), "", dr("Phone")).ToString
             txtCell.Text = IIf(IsDBNull(dr("Cell")), "", dr("Cell")).ToString
             txtEmail1.Text = IIf(IsDBNull(dr("email")), "", dr("email")).ToString
@@ -199,6 +201,7 @@ Partial Public Class frmAssesseeIndex
 
         dr("PIN") = mskPIN.Text.Trim()
         dr("State") = cboState.Text.Trim()
+        dr("STD") = txtSTD1.Text.Trim()
         dr("Phone") = txtPhone1.Text.Trim()
         dr("Cell") = txtCell.Text.Trim()
         dr("email") = txtEmail1.Text.Trim()
@@ -270,7 +273,7 @@ Partial Public Class frmAssesseeIndex
             If lstList.SelectedItems.Count = 0 Then Exit Sub
         End If
         ' The name is the only required field.
-        If txtLName.Text = "" Then
+        If txtLName.Text.Trim() = "" Then
             ShowMessage("Enter Assessee Name after that click here.")
             Exit Sub
         End If
@@ -339,16 +342,6 @@ err1:
         txtBankBranch.Enabled = Not blnFlag
         txtAcNo.Enabled = Not blnFlag
         cboBank.Enabled = Not blnFlag
-
-        ' DropDownList allows only list items, so free text for bank and ward can be typed only
-        ' while editing.
-        If blnFlag = True Then
-            cboBank.DropDownStyle = ComboBoxStyle.DropDownList
-            cboWard.DropDownStyle = ComboBoxStyle.DropDownList
-        Else
-            cboBank.DropDownStyle = ComboBoxStyle.DropDown
-            cboWard.DropDownStyle = ComboBoxStyle.DropDown
-        End If
 
         txtFileNo.ReadOnly = blnFlag
         txtRemark.ReadOnly = blnFlag

@@ -443,6 +443,7 @@ Partial Public Class frmAssesseeIndex
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         On Error GoTo ErrProc
         blnAddNew = True
+        lstList.Enabled = False
         Timer1.Enabled = True
 
         ClearAssesseeInfo()

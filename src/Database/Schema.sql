@@ -21,6 +21,7 @@ CREATE TABLE AssesseeInfo (
   District           TEXT,
   PIN                TEXT,
   State              TEXT,
+  STD                TEXT,
   Phone              TEXT,
   Cell               TEXT COLLATE NOCASE,
   email              TEXT,

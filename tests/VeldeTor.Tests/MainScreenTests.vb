@@ -75,11 +75,12 @@ Public Class MainScreenTests
     Public Sub SaveWithoutANameAsksForItAndWritesNothing()
         RunUI(Sub()
                   Dim strFolder = StartWithDatabase()
-                  AddTaxpayer("", "ABCDE1234F", "Clients")
+                  AddTaxpayer("   ", "ABCDE1234F", "Clients")
 
                   Assert.Contains("Enter Assessee Name after that click here.", Messages)
                   Assert.Empty(Query(strFolder, "SELECT AssesseeNo FROM AssesseeInfo"))
                   Assert.False(VeldeTor.My.MyProject.Forms.frmAssesseeIndex.txtLName.ReadOnly)
+                  Assert.False(VeldeTor.My.MyProject.Forms.frmAssesseeIndex.lstList.Enabled)
               End Sub)
     End Sub
 
@@ -115,10 +116,21 @@ Public Class MainScreenTests
                   frm.btnModify.PerformClick()
                   frm.txtLName.Text = "Ravi K. Sharma"
                   frm.txtCity.Text = "Pune"
+                  frm.cboBank.Text = "State Bank of India"
+                  frm.cboWard.Text = "Ward 2(1), Pune"
+                  frm.txtSTD1.Text = "020"
                   frm.btnSave.PerformClick()
                   Pump()
                   Assert.Equal({"Ravi K. Sharma|Pune"}, Query(strFolder, "SELECT Assessee_Name || '|' || City FROM AssesseeInfo"))
                   Assert.Equal("Ravi K. Sharma", frm.lstList.Items(0).Text)
+
+                  SelectRow("Ravi K. Sharma")
+                  Assert.Equal("State Bank of India|Ward 2(1), Pune|020", frm.cboBank.Text & "|" & frm.cboWard.Text & "|" & frm.txtSTD1.Text)
+                  frm.btnModify.PerformClick()
+                  frm.txtCell.Text = "9822012345"
+                  frm.btnSave.PerformClick()
+                  Pump()
+                  Assert.Equal({"State Bank of India|Ward 2(1), Pune|020"}, Query(strFolder, "SELECT Bank || '|' || Ward || '|' || STD FROM AssesseeInfo"))
 
                   frm.btnModify.PerformClick()
                   frm.txtCity.Text = "Nagpur"
@@ -127,6 +139,8 @@ Public Class MainScreenTests
                   Assert.Equal("Pune", frm.txtCity.Text)
                   Assert.True(frm.txtCity.ReadOnly)
                   Assert.Equal({"Pune"}, Query(strFolder, "SELECT City FROM AssesseeInfo"))
+                  frm.btnAdd.PerformClick()
+                  Assert.Equal("", frm.txtSTD1.Text)
               End Sub)
     End Sub
 
@@ -242,7 +256,7 @@ Public Class MainScreenTests
                                                   End Sub)
                   Raise(frm.picAbout, "Click")
 
-                  Assert.Equal(Application.ProductVersion & "|" & AppDir & "|" & strFolder, strShown)
+                  Assert.Equal("1.0.0|" & AppDir & "|" & strFolder, strShown)
                   Assert.False(VeldeTor.My.MyProject.Forms.AboutBox.Visible)
                   Assert.True(VeldeTor.My.MyProject.Forms.frmRegistrationNew.Visible)
               End Sub)
