@@ -1,6 +1,7 @@
 #!/usr/bin/env python3
 # Stand-in for the government e-payment portals that the program drives through Selenium (the
-# NSDL TIN challan pages and the income-tax e-filing portal). It serves the plain pages in this
+# NSDL TIN challan pages and the income-tax e-filing portal) and for the vendor's CRM sign-in,
+# which the main screen's "Renewal Details" link opens. It serves the plain pages in this
 # folder over HTTPS on loopback, chosen by the Host header, and writes every value, choice and
 # click that a page reports (POST /record) to a record file, one line each, as it arrives.
 # Chromium reaches it through --host-resolver-rules (setup.sh), so the program's URLs stay as
@@ -10,7 +11,8 @@ import http.server, ssl, sys, os, urllib.parse
 
 HERE = os.path.dirname(os.path.abspath(__file__))
 SITES = {"onlineservices.tin.egov-nsdl.com": "nsdl.html",
-         "eportal.incometax.gov.in": "itd.html"}
+         "eportal.incometax.gov.in": "itd.html",
+         "crm.example": "crm.html"}
 cert, key, record = sys.argv[1], sys.argv[2], sys.argv[3]
 port = int(sys.argv[4]) if len(sys.argv) > 4 else 8443
 
