@@ -30,6 +30,9 @@ Public Class clsTracesLogin
     End Sub
     Public Sub CRMLogin()
         Dim chrome As VeldeTor.DriverForAutomation
+        If strWebbrowser = Nothing Then
+            strWebbrowser = "Chrome"
+        End If
         chrome = New VeldeTor.DriverForAutomation(strWebbrowser)
         chrome.Navigate("https://crm.example/CRM/Account/Login?username=" + LicenseUserId + "&UserPassword=" + LicensePWD + "&Returnurl=https://products.example/user/renewalrequest")
         Application.DoEvents()

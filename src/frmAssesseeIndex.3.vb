@@ -425,6 +425,11 @@ Partial Public Class frmAssesseeIndex
 
     End Sub
 
+    Private Sub lnRenewalRequest_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnRenewalRequest.LinkClicked
+        Dim objTraces As New clsTracesLogin
+        objTraces.CRMLogin()
+    End Sub
+
     Private Sub picIncomeTax_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblSignerDigital.Click, picSignerDigital.Click, lblNotifier.Click, picNotifier.Click, lblPayroll.Click, picPayroll.Click, lblXBRL.Click, picXBRL.Click, lblGST.Click, picGST.Click, picIncomeTax.Click, lblIncomeTax.Click
         On Error Resume Next
         Shell("explorer   https://products.vendor.example/GalreRen/PurchaseEnquiry.aspx", AppWinStyle.MaximizedFocus)

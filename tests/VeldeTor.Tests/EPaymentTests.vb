@@ -13,7 +13,7 @@ Public Class EPaymentTests
         RunUI(Sub()
                   Dim frm = CType(OpenForm(Function(m) m.Challan284TaxUnderTheUndisclosedForeignIncomeAndAssetsAndImpositionOfTaxACT2015ToolStripMenuItem), VeldeTor.frmChallan284)
                   frm.radCorporationTax.Checked = True
-                  Dim rec = ChromeClick(frm.btnEPaymentChrome)
+                  Dim rec = ChromeClick(AddressOf frm.btnEPaymentChrome.PerformClick)
                   Assert.Contains("sendRequest(284)", rec)
                   Assert.Equal("0020", Last(rec, "MajorHead"))
                   Assert.Equal("12 MG ROAD", Last(rec, "Add_Line1"))
@@ -32,7 +32,7 @@ Public Class EPaymentTests
                   frm.txtEqualisationLevy.Text = "123456"
                   frm.txtInterest.Text = "78"
                   frm.radEPaySubsequentDate.Checked = True
-                  Dim rec = ChromeClick(frm.btnEPaymentChrome)
+                  Dim rec = ChromeClick(AddressOf frm.btnEPaymentChrome.PerformClick)
                   Assert.Contains("sendRequest(285)", rec)
                   Assert.Equal("12 MG ROAD", Last(rec, "Add_Line1"))
                   Assert.Equal("CHHATISGARH", Last(rec, "Add_State"))
@@ -55,7 +55,7 @@ Public Class EPaymentTests
                   Dim frm = CType(OpenForm(Function(m) m.Challan281ToolStripMenuItem1), VeldeTor.frmChallan281)
                   frm.radCompany.Checked = True
                   frm.radTaxPayer.Checked = True
-                  Dim rec = ChromeClick(frm.btnChromeEPayment)
+                  Dim rec = ChromeClick(AddressOf frm.btnChromeEPayment.PerformClick)
                   Assert.Contains("sendRequest(281)", rec)
                   Assert.Equal("0020", Last(rec, "MajorHead"))
                   Assert.Equal("200", Last(rec, "MinorHead"))
@@ -135,6 +135,20 @@ Public Class EPaymentTests
     End Sub
 
     <Fact>
+    Public Sub RenewalLinkOpensTheCRMSignInWithTheLicencesUserId()
+        RunUI(Sub()
+                  Dim strFolder = NewDatabase()
+                  Query(strFolder, "INSERT INTO RegistrationDetails (UserID, UserPassword, SiteKey) VALUES ('AB12345678', 'secret', '" & CISPLLicense.LicenseKey.GetServerBoundSiteKey() & "')")
+                  WriteSettings(strFolder)
+                  Dim frmMain = CType(Start(), VeldeTor.frmMDIParent)
+                  Dim lnk = VeldeTor.My.MyProject.Forms.frmAssesseeIndex.lnRenewalRequest
+                  Dim rec = ChromeClick(Sub() lnk.GetType().GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(lnk, {New LinkLabelLinkClickedEventArgs(lnk.Links(0))}))
+                  Assert.Equal("AB12345678", frmMain.lblTPCRN.Text)
+                  Assert.Contains("/CRM/Account/Login username=" & frmMain.lblTPCRN.Text & " UserPassword=****** Returnurl=https://products.example/user/renewalrequest", rec)
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Challan280IncomeTaxPortalLogsInWithThePANAndFillsTheBreakup()
         RunUI(Sub()
                   Dim frm = CType(OpenForm(Function(m) m.ChallansToolStripMenuItem), VeldeTor.frmChallan280)
@@ -142,7 +156,7 @@ Public Class EPaymentTests
                   frm.txtIncomeTax.Text = "5000"
                   frm.txtSurcharge.Text = "250"
                   frm.txtInterest.Text = "40"
-                  Dim rec = ChromeClick(frm.btnEpayInctax)
+                  Dim rec = ChromeClick(AddressOf frm.btnEpayInctax.PerformClick)
                   Assert.Equal("ABCDE1234F", Last(rec, "panAdhaarUserId"))
                   Assert.Equal("**********", Last(rec, "password"))
                   Assert.Contains("Challan 280", rec)
@@ -166,20 +180,20 @@ Public Class EPaymentTests
         frmIndex.lstList.Items(0).Selected = False
         frmIndex.lstList.Items(0).Selected = True
         Pump()
-        File.Delete(RecordFile)
-        ' The setup's driver beside the program (another test may have left a downloaded one there).
-        File.Delete(Path.Combine(AppDir, "chromedriver.exe"))
-        File.Copy("/usr/bin/chromedriver", Path.Combine(AppDir, "chromedriver.exe"))
         menuItem(frmMain).PerformClick()
         Pump()
         Return Application.OpenForms.Cast(Of Form)().Last()
     End Function
 
-    ' Clicks a Chrome e-payment button and returns what reached the portal stand-in. The browser
+    ' Gives a click that opens Chrome and returns what reached the portal stand-in. The browser
     ' stays open for the user, as the program leaves it: the test then ends the one it started.
-    Private Function ChromeClick(ByVal btn As Button) As List(Of String)
+    Private Function ChromeClick(ByVal click As Action) As List(Of String)
+        File.Delete(RecordFile)
+        ' The setup's driver beside the program (another test may have left a downloaded one there).
+        File.Delete(Path.Combine(AppDir, "chromedriver.exe"))
+        File.Copy("/usr/bin/chromedriver", Path.Combine(AppDir, "chromedriver.exe"))
         Dim before = Process.GetProcessesByName("chromium").Select(Function(p) p.Id).ToList()
-        btn.PerformClick()
+        click()
         Pump()
         For Each p In Process.GetProcessesByName("chromium")
             Try

@@ -109,6 +109,7 @@ Public Module Program
         VeldeTor.LicenseFY = ""
         VeldeTor.LicenseUserId = ""
         VeldeTor.LicenseType = Nothing
+        VeldeTor.strWebbrowser = Nothing
         Messages.Clear()
         Answers.Clear()
     End Sub
