@@ -318,7 +318,6 @@ Partial Public Class frmChallan280
         Me.radCorporationTax.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.radCorporationTax.Location = New System.Drawing.Point(200, 26)
         Me.radCorporationTax.Size = New System.Drawing.Size(250, 20)
-        Me.radCorporationTax.Tag = "0020"
         Me.radCorporationTax.Text = "(0020) INCOME TAX ON COMPANIES"
         Me.radCorporationTax.UseVisualStyleBackColor = False
         Me.radCorporationTax.Name = "radCorporationTax"
@@ -332,7 +331,6 @@ Partial Public Class frmChallan280
         Me.radIncomeTax.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.radIncomeTax.Location = New System.Drawing.Point(200, 52)
         Me.radIncomeTax.Size = New System.Drawing.Size(330, 20)
-        Me.radIncomeTax.Tag = "0021"
         Me.radIncomeTax.Text = "(0021)  INCOME TAX (OTHER THAN COMPANIES)"
         Me.radIncomeTax.UseVisualStyleBackColor = False
         Me.radIncomeTax.Name = "radIncomeTax"
@@ -648,7 +646,6 @@ Partial Public Class frmChallan280
         Me.rad100.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rad100.Location = New System.Drawing.Point(40, 30)
         Me.rad100.Size = New System.Drawing.Size(380, 20)
-        Me.rad100.Tag = "100"
         Me.rad100.Text = "Advance Tax (100)"
         Me.rad100.UseVisualStyleBackColor = False
         Me.rad100.Name = "rad100"
@@ -662,7 +659,6 @@ Partial Public Class frmChallan280
         Me.rad300.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rad300.Location = New System.Drawing.Point(40, 54)
         Me.rad300.Size = New System.Drawing.Size(380, 20)
-        Me.rad300.Tag = "300"
         Me.rad300.Text = "Self Assessment Tax (300)"
         Me.rad300.UseVisualStyleBackColor = False
         Me.rad300.Name = "rad300"
@@ -676,7 +672,6 @@ Partial Public Class frmChallan280
         Me.rad400.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rad400.Location = New System.Drawing.Point(40, 78)
         Me.rad400.Size = New System.Drawing.Size(380, 20)
-        Me.rad400.Tag = "400"
         Me.rad400.Text = "Tax on Regular Assessment (400)"
         Me.rad400.UseVisualStyleBackColor = False
         Me.rad400.Name = "rad400"
@@ -690,7 +685,6 @@ Partial Public Class frmChallan280
         Me.rad102.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rad102.Location = New System.Drawing.Point(440, 30)
         Me.rad102.Size = New System.Drawing.Size(380, 20)
-        Me.rad102.Tag = "102"
         Me.rad102.Text = "Surtax (102)"
         Me.rad102.UseVisualStyleBackColor = False
         Me.rad102.Name = "rad102"
@@ -704,7 +698,6 @@ Partial Public Class frmChallan280
         Me.rad106.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rad106.Location = New System.Drawing.Point(440, 54)
         Me.rad106.Size = New System.Drawing.Size(380, 20)
-        Me.rad106.Tag = "106"
         Me.rad106.Text = "Tax on Distributed Profits of Domestic Companies (106)"
         Me.rad106.UseVisualStyleBackColor = False
         Me.rad106.Name = "rad106"
@@ -718,7 +711,6 @@ Partial Public Class frmChallan280
         Me.rad107.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rad107.Location = New System.Drawing.Point(440, 78)
         Me.rad107.Size = New System.Drawing.Size(380, 20)
-        Me.rad107.Tag = "107"
         Me.rad107.Text = "Tax on Distributed Income to Unit Holders (107)"
         Me.rad107.UseVisualStyleBackColor = False
         Me.rad107.Name = "rad107"

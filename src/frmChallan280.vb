@@ -23,8 +23,11 @@ Partial Public Class frmChallan280
         ResetChallan()
         LoadList()
 
-        txtLeft.Text = 0
-        txtTop.Text = 0
+        Dim shtLeft As Short
+        Dim shtTop As Short
+        GetMargin("Challan280", shtLeft, shtTop)
+        txtLeft.Text = shtLeft
+        txtTop.Text = shtTop
         blnMarginChange = False
         FillCombo()
 
@@ -79,14 +82,6 @@ Partial Public Class frmChallan280
         mskChallanDate.Text = Date.Today.ToString("dd/MM/yyyy")
     End Sub
 
-    ''' <summary>The head option in the panel whose Tag holds the code, Nothing for an unknown code.</summary>
-    Private Function HeadOption(ByVal pnlHeads As Panel, ByVal strCode As String) As RadioButton
-        For Each rad As RadioButton In pnlHeads.Controls.OfType(Of RadioButton)()
-            If rad.Tag = strCode Then Return rad
-        Next
-        Return Nothing
-    End Function
-
     Private Sub LoadList()
         Me.Cursor = Cursors.WaitCursor
 
@@ -98,8 +93,21 @@ Partial Public Class frmChallan280
         cboChallanList.Items.Clear()
         For i As Integer = 0 To tblChallanList.Rows.Count - 1
             ' The entry shows the minor head's caption; an unknown code leaves the type blank.
-            Dim radType As RadioButton = HeadOption(Panel4, tblChallanList.Rows(i).Item("TypeOfPayment").ToString)
-            Dim strType As String = IIf(radType Is Nothing, "", radType.Text)
+            Dim strType As String = ""
+            Select Case tblChallanList.Rows(i).Item("TypeOfPayment").ToString
+                Case "100"
+                    strType = rad100.Text
+                Case "300"
+                    strType = rad300.Text
+                Case "400"
+                    strType = rad400.Text
+                Case "102"
+                    strType = rad102.Text
+                Case "106"
+                    strType = rad106.Text
+                Case "107"
+                    strType = rad107.Text
+            End Select
 
             Dim str280 As String = "AY " & IIf(IsDBNull(tblChallanList.Rows(i).Item("AY")), "", tblChallanList.Rows(i).Item("AY")).ToString & " | " & strType & " | Rs." & IIf(IsDBNull(tblChallanList.Rows(i).Item("Total")), 0, tblChallanList.Rows(i).Item("Total")).ToString & " | " & _
             tblChallanList.Rows(i).Item("ChallanID").ToString
@@ -179,10 +187,26 @@ Partial Public Class frmChallan280
                 mskChallanDate.Text = "__/__/____"
             End If
 
-            Dim radHead As RadioButton = HeadOption(Panel2, dr("TaxApplicable").ToString)
-            If radHead IsNot Nothing Then radHead.Checked = True
-            radHead = HeadOption(Panel4, dr("TypeOfPayment").ToString)
-            If radHead IsNot Nothing Then radHead.Checked = True
+            Select Case dr("TaxApplicable").ToString
+                Case "0020"
+                    radCorporationTax.Checked = True
+                Case "0021"
+                    radIncomeTax.Checked = True
+            End Select
+            Select Case dr("TypeOfPayment").ToString
+                Case "100"
+                    rad100.Checked = True
+                Case "300"
+                    rad300.Checked = True
+                Case "400"
+                    rad400.Checked = True
+                Case "102"
+                    rad102.Checked = True
+                Case "106"
+                    rad106.Checked = True
+                Case "107"
+                    rad107.Checked = True
+            End Select
 
             txtIncomeTax.Text = Val(dr("IncomeTax").ToString)
             txtSurcharge.Text = Val(dr("Surcharge").ToString)
@@ -236,11 +260,27 @@ Partial Public Class frmChallan280
     End Sub
 
     Private Sub radMajorHead_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles radCorporationTax.CheckedChanged, radIncomeTax.CheckedChanged
-        If sender.Checked Then strTaxApplicable = sender.Tag
+        If radCorporationTax.Checked Then
+            strTaxApplicable = "0020"
+        ElseIf radIncomeTax.Checked Then
+            strTaxApplicable = "0021"
+        End If
     End Sub
 
     Private Sub radMinorHead_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rad100.CheckedChanged, rad300.CheckedChanged, rad400.CheckedChanged, rad102.CheckedChanged, rad106.CheckedChanged, rad107.CheckedChanged
-        If sender.Checked Then strTypeOFPayment = sender.Tag
+        If rad100.Checked Then
+            strTypeOFPayment = "100"
+        ElseIf rad300.Checked Then
+            strTypeOFPayment = "300"
+        ElseIf rad400.Checked Then
+            strTypeOFPayment = "400"
+        ElseIf rad102.Checked Then
+            strTypeOFPayment = "102"
+        ElseIf rad106.Checked Then
+            strTypeOFPayment = "106"
+        ElseIf rad107.Checked Then
+            strTypeOFPayment = "107"
+        End If
     End Sub
 
     ''' <summary>The cess is a share of tax and surcharge, at the rate of the assessment year (as in Challan 284).</summary>
@@ -298,9 +338,14 @@ Partial Public Class frmChallan280
         SetCrText(ReportToView, "txtEmail", txtEmail.Text)
 
         ' The tick goes into the object named after the checked head's code (txt0020, txt100, ...).
-        For Each rad As RadioButton In Panel2.Controls.OfType(Of RadioButton)().Concat(Panel4.Controls.OfType(Of RadioButton)())
-            If rad.Checked Then SetCrText(ReportToView, "txt" & rad.Tag, "ü")
-        Next
+        If radCorporationTax.Checked Then SetCrText(ReportToView, "txt0020", "ü")
+        If radIncomeTax.Checked Then SetCrText(ReportToView, "txt0021", "ü")
+        If rad100.Checked Then SetCrText(ReportToView, "txt100", "ü")
+        If rad300.Checked Then SetCrText(ReportToView, "txt300", "ü")
+        If rad400.Checked Then SetCrText(ReportToView, "txt400", "ü")
+        If rad102.Checked Then SetCrText(ReportToView, "txt102", "ü")
+        If rad106.Checked Then SetCrText(ReportToView, "txt106", "ü")
+        If rad107.Checked Then SetCrText(ReportToView, "txt107", "ü")
 
         If cboAY.Text >= "2019-2020" Then
             SetCrText(ReportToView, "txtCess", "Health & Education Cess")
@@ -327,7 +372,14 @@ Partial Public Class frmChallan280
 
     ''' <summary>The address parts that are not empty, joined with ", ".</summary>
     Private Function JoinAddress(ByVal ParamArray arrParts() As String) As String
-        Return String.Join(", ", arrParts.Where(Function(s) s <> ""))
+        Dim strAddress As String = ""
+        For Each strPart As String In arrParts
+            If strPart <> "" Then
+                If strAddress <> "" Then strAddress = strAddress & ", "
+                strAddress = strAddress & strPart
+            End If
+        Next
+        Return strAddress
     End Function
 
     ''' <summary>Loads Reports\Challan280.rpt afresh into ReportToView and fills it, as Challan 284 does.</summary>

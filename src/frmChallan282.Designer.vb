@@ -337,7 +337,6 @@ Partial Public Class frmChallan282
         Me.rad0023.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rad0023.Location = New System.Drawing.Point(130, 26)
         Me.rad0023.Size = New System.Drawing.Size(280, 20)
-        Me.rad0023.Tag = "0023"
         Me.rad0023.Text = "(0023) HOTEL RECEIPTS TAX"
         Me.rad0023.UseVisualStyleBackColor = False
         Me.rad0023.Name = "rad0023"
@@ -351,7 +350,6 @@ Partial Public Class frmChallan282
         Me.rad0024.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rad0024.Location = New System.Drawing.Point(130, 52)
         Me.rad0024.Size = New System.Drawing.Size(280, 20)
-        Me.rad0024.Tag = "0024"
         Me.rad0024.Text = "(0024) INTEREST TAX"
         Me.rad0024.UseVisualStyleBackColor = False
         Me.rad0024.Name = "rad0024"
@@ -365,7 +363,6 @@ Partial Public Class frmChallan282
         Me.rad0028.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rad0028.Location = New System.Drawing.Point(130, 78)
         Me.rad0028.Size = New System.Drawing.Size(280, 20)
-        Me.rad0028.Tag = "0028"
         Me.rad0028.Text = "(0028) EXPENDITURE/OTHER TAX"
         Me.rad0028.UseVisualStyleBackColor = False
         Me.rad0028.Name = "rad0028"
@@ -379,7 +376,6 @@ Partial Public Class frmChallan282
         Me.rad0034.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rad0034.Location = New System.Drawing.Point(130, 104)
         Me.rad0034.Size = New System.Drawing.Size(280, 20)
-        Me.rad0034.Tag = "0034"
         Me.rad0034.Text = "(0034) SECURITIES TRANSACTION TAX"
         Me.rad0034.UseVisualStyleBackColor = False
         Me.rad0034.Name = "rad0034"
@@ -393,7 +389,6 @@ Partial Public Class frmChallan282
         Me.rad0031.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rad0031.Location = New System.Drawing.Point(420, 26)
         Me.rad0031.Size = New System.Drawing.Size(280, 20)
-        Me.rad0031.Tag = "0031"
         Me.rad0031.Text = "(0031) ESTATE DUTY"
         Me.rad0031.UseVisualStyleBackColor = False
         Me.rad0031.Name = "rad0031"
@@ -407,7 +402,6 @@ Partial Public Class frmChallan282
         Me.rad0032.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rad0032.Location = New System.Drawing.Point(420, 52)
         Me.rad0032.Size = New System.Drawing.Size(280, 20)
-        Me.rad0032.Tag = "0032"
         Me.rad0032.Text = "(0032) WEALTH TAX"
         Me.rad0032.UseVisualStyleBackColor = False
         Me.rad0032.Name = "rad0032"
@@ -421,7 +415,6 @@ Partial Public Class frmChallan282
         Me.rad0033.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rad0033.Location = New System.Drawing.Point(420, 78)
         Me.rad0033.Size = New System.Drawing.Size(280, 20)
-        Me.rad0033.Tag = "0033"
         Me.rad0033.Text = "(0033) GIFT TAX"
         Me.rad0033.UseVisualStyleBackColor = False
         Me.rad0033.Name = "rad0033"
@@ -756,7 +749,6 @@ Partial Public Class frmChallan282
         Me.rad100.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rad100.Location = New System.Drawing.Point(40, 30)
         Me.rad100.Size = New System.Drawing.Size(380, 20)
-        Me.rad100.Tag = "100"
         Me.rad100.Text = "Advance Tax (100)"
         Me.rad100.UseVisualStyleBackColor = False
         Me.rad100.Name = "rad100"
@@ -770,7 +762,6 @@ Partial Public Class frmChallan282
         Me.rad300.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rad300.Location = New System.Drawing.Point(40, 54)
         Me.rad300.Size = New System.Drawing.Size(380, 20)
-        Me.rad300.Tag = "300"
         Me.rad300.Text = "Self Assessment Tax (300)"
         Me.rad300.UseVisualStyleBackColor = False
         Me.rad300.Name = "rad300"
@@ -784,7 +775,6 @@ Partial Public Class frmChallan282
         Me.rad400.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rad400.Location = New System.Drawing.Point(40, 78)
         Me.rad400.Size = New System.Drawing.Size(380, 20)
-        Me.rad400.Tag = "400"
         Me.rad400.Text = "Tax on Regular Assessment (400)"
         Me.rad400.UseVisualStyleBackColor = False
         Me.rad400.Name = "rad400"

@@ -23,8 +23,11 @@ Partial Public Class frmChallan282
         ResetChallan()
         LoadList()
 
-        txtLeft.Text = 0
-        txtTop.Text = 0
+        Dim shtLeft As Short
+        Dim shtTop As Short
+        GetMargin("Challan282", shtLeft, shtTop)
+        txtLeft.Text = shtLeft
+        txtTop.Text = shtTop
         blnMarginChange = False
         FillCombo()
 
@@ -78,14 +81,6 @@ Partial Public Class frmChallan282
         mskChallanDate.Text = Date.Today.ToString("dd/MM/yyyy")
     End Sub
 
-    ''' <summary>The head option in the panel whose Tag holds the code, Nothing for an unknown code.</summary>
-    Private Function HeadOption(ByVal pnlHeads As Panel, ByVal strCode As String) As RadioButton
-        For Each rad As RadioButton In pnlHeads.Controls.OfType(Of RadioButton)()
-            If rad.Tag = strCode Then Return rad
-        Next
-        Return Nothing
-    End Function
-
     Private Sub LoadList()
         Me.Cursor = Cursors.WaitCursor
 
@@ -97,8 +92,15 @@ Partial Public Class frmChallan282
         cboChallanList.Items.Clear()
         For i As Integer = 0 To tblChallanList.Rows.Count - 1
             ' The entry shows the minor head's caption; an unknown code leaves the type blank.
-            Dim radType As RadioButton = HeadOption(Panel4, tblChallanList.Rows(i).Item("TypeOfPayment").ToString)
-            Dim strType As String = IIf(radType Is Nothing, "", radType.Text)
+            Dim strType As String = ""
+            Select Case tblChallanList.Rows(i).Item("TypeOfPayment").ToString
+                Case "100"
+                    strType = rad100.Text
+                Case "300"
+                    strType = rad300.Text
+                Case "400"
+                    strType = rad400.Text
+            End Select
 
             Dim str282 As String = "AY " & IIf(IsDBNull(tblChallanList.Rows(i).Item("AY")), "", tblChallanList.Rows(i).Item("AY")).ToString & " | " & strType & " | Rs." & IIf(IsDBNull(tblChallanList.Rows(i).Item("Total")), 0, tblChallanList.Rows(i).Item("Total")).ToString & " | " & _
             tblChallanList.Rows(i).Item("ChallanID").ToString
@@ -176,10 +178,30 @@ Partial Public Class frmChallan282
                 mskChallanDate.Text = "__/__/____"
             End If
 
-            Dim radHead As RadioButton = HeadOption(Panel2, dr("TaxApplicable").ToString)
-            If radHead IsNot Nothing Then radHead.Checked = True
-            radHead = HeadOption(Panel4, dr("TypeOfPayment").ToString)
-            If radHead IsNot Nothing Then radHead.Checked = True
+            Select Case dr("TaxApplicable").ToString
+                Case "0023"
+                    rad0023.Checked = True
+                Case "0024"
+                    rad0024.Checked = True
+                Case "0028"
+                    rad0028.Checked = True
+                Case "0034"
+                    rad0034.Checked = True
+                Case "0031"
+                    rad0031.Checked = True
+                Case "0032"
+                    rad0032.Checked = True
+                Case "0033"
+                    rad0033.Checked = True
+            End Select
+            Select Case dr("TypeOfPayment").ToString
+                Case "100"
+                    rad100.Checked = True
+                Case "300"
+                    rad300.Checked = True
+                Case "400"
+                    rad400.Checked = True
+            End Select
 
             txtIncomeTax.Text = Val(dr("IncomeTax").ToString)
             txtInterest.Text = Val(dr("Interest").ToString)
@@ -231,11 +253,31 @@ Partial Public Class frmChallan282
     End Sub
 
     Private Sub radMajorHead_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rad0023.CheckedChanged, rad0024.CheckedChanged, rad0028.CheckedChanged, rad0034.CheckedChanged, rad0031.CheckedChanged, rad0032.CheckedChanged, rad0033.CheckedChanged
-        If sender.Checked Then strTaxApplicable = sender.Tag
+        If rad0023.Checked Then
+            strTaxApplicable = "0023"
+        ElseIf rad0024.Checked Then
+            strTaxApplicable = "0024"
+        ElseIf rad0028.Checked Then
+            strTaxApplicable = "0028"
+        ElseIf rad0034.Checked Then
+            strTaxApplicable = "0034"
+        ElseIf rad0031.Checked Then
+            strTaxApplicable = "0031"
+        ElseIf rad0032.Checked Then
+            strTaxApplicable = "0032"
+        ElseIf rad0033.Checked Then
+            strTaxApplicable = "0033"
+        End If
     End Sub
 
     Private Sub radMinorHead_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rad100.CheckedChanged, rad300.CheckedChanged, rad400.CheckedChanged
-        If sender.Checked Then strTypeOFPayment = sender.Tag
+        If rad100.Checked Then
+            strTypeOFPayment = "100"
+        ElseIf rad300.Checked Then
+            strTypeOFPayment = "300"
+        ElseIf rad400.Checked Then
+            strTypeOFPayment = "400"
+        End If
     End Sub
 
     Private Sub txtIncomeTax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtIncomeTax.TextChanged, txtInterest.TextChanged, txtPenalty.TextChanged, txtOther.TextChanged
@@ -272,9 +314,16 @@ Partial Public Class frmChallan282
         SetCrText(ReportToView, "txtEmail", txtEmail.Text)
 
         ' The tick goes into the object named after the checked head's code (txt0020, txt100, ...).
-        For Each rad As RadioButton In Panel2.Controls.OfType(Of RadioButton)().Concat(Panel4.Controls.OfType(Of RadioButton)())
-            If rad.Checked Then SetCrText(ReportToView, "txt" & rad.Tag, "ü")
-        Next
+        If rad0023.Checked Then SetCrText(ReportToView, "txt0023", "ü")
+        If rad0024.Checked Then SetCrText(ReportToView, "txt0024", "ü")
+        If rad0028.Checked Then SetCrText(ReportToView, "txt0028", "ü")
+        If rad0034.Checked Then SetCrText(ReportToView, "txt0034", "ü")
+        If rad0031.Checked Then SetCrText(ReportToView, "txt0031", "ü")
+        If rad0032.Checked Then SetCrText(ReportToView, "txt0032", "ü")
+        If rad0033.Checked Then SetCrText(ReportToView, "txt0033", "ü")
+        If rad100.Checked Then SetCrText(ReportToView, "txt100", "ü")
+        If rad300.Checked Then SetCrText(ReportToView, "txt300", "ü")
+        If rad400.Checked Then SetCrText(ReportToView, "txt400", "ü")
 
         SetCrText(ReportToView, "txtTax", txtIncomeTax.Text)
         SetCrText(ReportToView, "txtInterest", txtInterest.Text)
@@ -296,7 +345,14 @@ Partial Public Class frmChallan282
 
     ''' <summary>The address parts that are not empty, joined with ", ".</summary>
     Private Function JoinAddress(ByVal ParamArray arrParts() As String) As String
-        Return String.Join(", ", arrParts.Where(Function(s) s <> ""))
+        Dim strAddress As String = ""
+        For Each strPart As String In arrParts
+            If strPart <> "" Then
+                If strAddress <> "" Then strAddress = strAddress & ", "
+                strAddress = strAddress & strPart
+            End If
+        Next
+        Return strAddress
     End Function
 
     ''' <summary>Loads Reports\Challan282.rpt afresh into ReportToView and fills it, as Challan 284 does.</summary>
