@@ -97,6 +97,22 @@ Public Class Challan280282Tests
     End Sub
 
     <Fact>
+    Public Sub Challan280SavedWithNoTypeOfPaymentIsListedWithABlankTypeAndOpensAgain()
+        RunUI(Sub()
+                  Open280()
+                  Dim frm = VeldeTor.My.MyProject.Forms.frmChallan280
+                  frm.txtIncomeTax.Text = "1000"
+                  frm.btnSave.PerformClick()
+                  Pump()
+                  Assert.Contains(" |  | Rs.", frm.cboChallanList.Text)
+                  frm.btnClose.PerformClick()
+                  VeldeTor.My.MyProject.Forms.frmMDIParent.ChallansToolStripMenuItem.PerformClick()
+                  Pump()
+                  Assert.Equal(1, VeldeTor.My.MyProject.Forms.frmChallan280.cboChallanList.Items.Count)
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Challan282SavesItsHeadsAndTotalAndLoadsThemBack()
         RunUI(Sub()
                   Dim strFolder = Open282()
@@ -200,6 +216,30 @@ Public Class Challan280282Tests
                   Assert.Equal("ü", ReportText("txt300"))
                   Assert.Equal("750", ReportText("txtTax"))
                   Assert.Equal("750", ReportText("txtPayerRs"))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MarginsSavedByPreviewAndPrintAreReadBackWhenTheFormsOpenAgain()
+        RunUI(Sub()
+                  Open280()
+                  Dim forms = VeldeTor.My.MyProject.Forms
+                  forms.frmChallan280.txtLeft.Text = "5"
+                  forms.frmChallan280.txtTop.Text = "20"
+                  forms.frmChallan280.btnPreview.PerformClick()
+                  forms.frmMDIParent.Challan282ToolStripMenuItem.PerformClick()
+                  Pump()
+                  forms.frmChallan282.txtLeft.Text = "7"
+                  forms.frmChallan282.txtTop.Text = "9"
+                  forms.frmChallan282.btnPrint.PerformClick()
+                  forms.frmChallan280.Close()
+                  forms.frmChallan282.Close()
+
+                  forms.frmMDIParent.ChallansToolStripMenuItem.PerformClick()
+                  forms.frmMDIParent.Challan282ToolStripMenuItem.PerformClick()
+                  Pump()
+                  Assert.Equal({"5", "20"}, {forms.frmChallan280.txtLeft.Text, forms.frmChallan280.txtTop.Text})
+                  Assert.Equal({"7", "9"}, {forms.frmChallan282.txtLeft.Text, forms.frmChallan282.txtTop.Text})
               End Sub)
     End Sub
 
