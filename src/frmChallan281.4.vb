@@ -28,22 +28,30 @@ Partial Public Class frmChallan281
                 radNonCompany.Checked = True
             End If
 
-            If tblChallan.Rows(0)("TypeOfPayment").ToString <> "" Then
+            ' TypeOfPayment holds "200" (payable by taxpayer) or "400" (regular assessment).
+            If tblChallan.Rows(0)("TypeOfPayment").ToString = "400" Then
+                radRegularAssessment.Checked = True
+            Else
+                radTaxPayer.Checked = True
+            End If
+
+            cboNatureOfPayment.SelectedIndex = -1
+            If tblChallan.Rows(0)("SectionCode").ToString <> "" Then
                 For i As Int16 = 0 To cboNatureOfPayment.Items.Count - 1
                     ' Only the code before the "-" is stored, so the item is found by prefix. For
                     ' example, a stored "92B" selects the first item that starts with "92B".
-                    If cboNatureOfPayment.Items(i).ToString.StartsWith(tblChallan.Rows(0)("TypeOfPayment").ToString) = True Then
+                    If cboNatureOfPayment.Items(i).ToString.StartsWith(tblChallan.Rows(0)("SectionCode").ToString) = True Then
                         cboNatureOfPayment.SelectedIndex = i
                         Exit For
                     End If
                 Next
-            Else
-                cboNatureOfPayment.SelectedIndex = -1
             End If
 
-            ' The bare code is shown only when no listed item starts with it, so the selected item
-            ' (and the code SaveChallan takes from it) is kept.
-            If cboNatureOfPayment.SelectedIndex = -1 Then cboNatureOfPayment.Text = IIf(IsDBNull(tblChallan.Rows(0)("TypeOfPayment")) = True, "", tblChallan.Rows(0)("TypeOfPayment"))
+            ' A code no longer on the customised list is added back from the full list (sprList),
+            ' so the loaded challan shows its nature and SaveChallan keeps the code.
+            For i As Integer = 0 To sprList_Sheet1.RowCount - 1
+                If cboNatureOfPayment.SelectedIndex = -1 And sprList_Sheet1.Cells(i, 1).Text = tblChallan.Rows(0)("SectionCode").ToString Then cboNatureOfPayment.SelectedIndex = cboNatureOfPayment.Items.Add(sprList_Sheet1.Cells(i, 2).Text)
+            Next
             txtIncomeTax.Text = Val(IIf(IsDBNull(tblChallan.Rows(0)("IncomeTax")) = True, 0, tblChallan.Rows(0)("IncomeTax"))).ToString
             txtSurcharge.Text = Val(IIf(IsDBNull(tblChallan.Rows(0)("Surcharge")) = True, 0, tblChallan.Rows(0)("Surcharge"))).ToString
             txtEduCess.Text = CStr(Val(IIf(IsDBNull(tblChallan.Rows(0)("EducationCess")) = True, 0, tblChallan.Rows(0)("EducationCess"))))
@@ -160,13 +168,8 @@ Partial Public Class frmChallan281
         ' 0 means company and 1 means non-company. LoadChallan and LoadList read the column with
         ' the same meaning.
         rowChallan("TaxApplicable") = IIf(radCompany.Checked, 0, 1)
-        If cboNatureOfPayment.Text.Contains("-") Then
-            ' Keeps only the text before the first "-". For example, "92B - text" is stored as
-            ' "92B". SectionCode at 176 gets the same value.
-            rowChallan("TypeOfPayment") = Trim(cboNatureOfPayment.Text.Split("-")(0))
-        Else
-            rowChallan("TypeOfPayment") = ""
-        End If
+        ' The type of payment is stored as "200" or "400", the codes the Challan Register labels.
+        rowChallan("TypeOfPayment") = IIf(radRegularAssessment.Checked, "400", "200")
         rowChallan("IncomeTax") = Val(txtIncomeTax.Text)
         rowChallan("Surcharge") = Val(txtSurcharge.Text)
         rowChallan("Interest") = Val(txtInterest.Text)
@@ -189,6 +192,8 @@ Partial Public Class frmChallan281
 
             rowChallan("EducationCess") = Val(txtEduCess.Text)
         If cboNatureOfPayment.Text.Contains("-") Then
+            ' Keeps only the text before the first "-". For example, "92B - text" is stored as
+            ' "92B".
             rowChallan("SectionCode") = Trim(cboNatureOfPayment.Text.Split("-")(0))
         Else
             rowChallan("SectionCode") = ""

@@ -64,11 +64,12 @@ Public Class Challan281Tests
                   Dim strFolder = TaxpayerDatabase()
                   Dim frm = Open281(strFolder)
                   FillChallan(frm)
+                  frm.radRegularAssessment.Checked = True
                   Assert.Equal("440", frm.txtEduCess.Text)
                   Assert.Equal("11490", frm.txtTotal.Text)
                   frm.btnSave.PerformClick()
                   Pump()
-                  Assert.Equal({"ITNS281|2024-2025|Q2|0|92B|10000.0|440.0|11490.0"}, Query(strFolder, "Select ChallanNo || '|' || AY || '|' || Quarter || '|' || TaxApplicable || '|' || TypeOfPayment || '|' || IncomeTax || '|' || EducationCess || '|' || Total From Challan"))
+                  Assert.Equal({"ITNS281|2024-2025|Q2|0|400|92B|10000.0|440.0|11490.0"}, Query(strFolder, "Select ChallanNo || '|' || AY || '|' || Quarter || '|' || TaxApplicable || '|' || TypeOfPayment || '|' || SectionCode || '|' || IncomeTax || '|' || EducationCess || '|' || Total From Challan"))
                   Assert.Equal(1, frm.cboChallanList.Items.Count)
 
                   frm.btnNew.PerformClick()
@@ -76,17 +77,18 @@ Public Class Challan281Tests
                   frm.cboChallanList.SelectedIndex = 0
                   Pump()
                   Assert.True(frm.radCompany.Checked)
+                  Assert.True(frm.radRegularAssessment.Checked)
                   Assert.StartsWith("92B - 192", frm.cboNatureOfPayment.Text)
                   Assert.Equal("Q2", frm.cboQuarter.Text)
                   Assert.Equal("10000", frm.txtIncomeTax.Text)
                   Assert.Equal("50", frm.txtInterest.Text)
                   Assert.Equal("11490", frm.txtTotal.Text)
 
-                  ' Saving the loaded challan again updates it and keeps its nature code.
+                  ' Saving the loaded challan again updates it and keeps its type and nature code.
                   frm.txtPenalty.Text = "10"
                   frm.btnSave.PerformClick()
                   Pump()
-                  Assert.Equal({"92B|92B|10.0|11500.0"}, Query(strFolder, "Select TypeOfPayment || '|' || SectionCode || '|' || Penalty || '|' || Total From Challan"))
+                  Assert.Equal({"400|92B|10.0|11500.0"}, Query(strFolder, "Select TypeOfPayment || '|' || SectionCode || '|' || Penalty || '|' || Total From Challan"))
 
                   frm.btnDelete.PerformClick()
                   Pump()
@@ -100,7 +102,7 @@ Public Class Challan281Tests
     Public Sub ChallanWithoutTaxApplicableLoadsAsNonCompany()
         RunUI(Sub()
                   Dim strFolder = TaxpayerDatabase()
-                  Query(strFolder, "Insert Into Challan (AssesseeNo, ChallanNo, AY, TypeOfPayment, IncomeTax, Total) Values (1, 'ITNS281', '2024-2025', '94C', 300, 300)")
+                  Query(strFolder, "Insert Into Challan (AssesseeNo, ChallanNo, AY, SectionCode, IncomeTax, Total) Values (1, 'ITNS281', '2024-2025', '94C', 300, 300)")
                   Dim frm = Open281(strFolder)
                   frm.cboChallanList.SelectedIndex = 0
                   Pump()
@@ -134,6 +136,7 @@ Public Class Challan281Tests
     Public Sub CustomisedNatureListIsSavedAndReadBack()
         RunUI(Sub()
                   Dim strFolder = TaxpayerDatabase()
+                  Query(strFolder, "Insert Into Challan (AssesseeNo, ChallanNo, AY, TaxApplicable, TypeOfPayment, SectionCode, Total) Values (1, 'ITNS281', '2024-2025', '0', '400', '92B', 100)")
                   Dim frm = Open281(strFolder)
                   frm.btnCustomize.PerformClick()
                   Assert.True(frm.pnlCustomList.Visible)
@@ -158,6 +161,14 @@ Public Class Challan281Tests
                   Assert.Equal(52, frm.sprList_Sheet1.RowCount)
                   Assert.True(frm.sprList_Sheet1.Cells(8, 0).Value = True)
                   Assert.False(frm.sprList_Sheet1.Cells(9, 0).Value = True)
+
+                  ' A saved challan whose nature is off the list shows it and keeps it when saved.
+                  frm.cboChallanList.SelectedIndex = 0
+                  Pump()
+                  Assert.StartsWith("92B - 192", frm.cboNatureOfPayment.Text)
+                  frm.btnSave.PerformClick()
+                  Pump()
+                  Assert.Equal({"400|92B"}, Query(strFolder, "Select TypeOfPayment || '|' || SectionCode From Challan"))
               End Sub)
     End Sub
 

@@ -19,7 +19,7 @@ Public Class RegisterChartTests
             Using cmd = cn.CreateCommand()
                 cmd.CommandText = "Insert Into AssesseeInfo (AssesseeNo, Assessee_Name, PAN, Assessee_Group, HideFlag) Values (1, 'Asha Traders', 'AAAPA1234A', 'Delhi', 0), (2, 'Bina Mills', 'BBBPB1234B', 'Mumbai', 0);" &
                     "Insert Into Challan (ChallanID, AssesseeNo, ChallanNo, AY, ChallanDate, InstallmentNo, TaxApplicable, TypeOfPayment, Total, DateOfPayment, BankBranchName, BSRCode, ChallanSrNo) Values " &
-                    "(1, 1, 'ITNS281', '2024-2025', '10/05/2023', 0, '0', '92B', 1000, '', '', '', ''), (2, 1, 'ITNS284', '2024-2025', '11/05/2023', 0, '1', '108', 2000, '', '', '', ''), " &
+                    "(1, 1, 'ITNS281', '2024-2025', '10/05/2023', 0, '0', '400', 1000, '', '', '', ''), (2, 1, 'ITNS284', '2024-2025', '11/05/2023', 0, '1', '108', 2000, '', '', '', ''), " &
                     "(3, 1, 'ITNS285', '2024-2025', '12/05/2023', 0, '0045', '119', 3000, '', '', '', ''), (4, 2, 'ITNS280', '2024-2025', '13/05/2023', 0, '0020', '100', 4000, '', '', '', '')"
                 cmd.ExecuteNonQuery()
             End Using
@@ -71,7 +71,7 @@ Public Class RegisterChartTests
                   Assert.Equal("All", frm.cboGroup.Text)
                   Assert.Equal({"4", "3", "2", "1"}, Column(frm, 0))
                   Assert.Equal({"INCOME TAX ON COMPANIES", "OTHER TAXES AND DUTIES ON COMMODITIES AND SERVICES", "INCOME TAX (OTHER THAN COMPANIES)", "COMPANY DEDUCTEES"}, Column(frm, 6))
-                  Assert.Equal({"Advance Tax", "Equalization levy", "For Other than Companies", "92B"}, Column(frm, 7))
+                  Assert.Equal({"Advance Tax", "Equalization levy", "For Other than Companies", "TDS/TCS Regular Assessment (Raised by I.T. Deptt.) "}, Column(frm, 7))
               End Sub)
     End Sub
 
