@@ -30,6 +30,8 @@ Partial Public Class frmChallan281
             .elements("Add_Line4").value = txtAddress4.Text
             .elements("Add_Line5").value = txtAddress5.Text
             .elements("Add_PIN").value = txtPin.Text
+            .elements("Add_State").SelectedIndex = Val(EncodeStateForEpayment2(cboState.Text)) - 1
+            .elements("AssessYear").value = cboAY.Text.Replace("-20", "-")
             .elements("TAN").value = txtTAN.Text
             .elements("Add_EMAIL").value = txtEmail.Text
             .elements("Add_MOBILE").value = txtMobile.Text

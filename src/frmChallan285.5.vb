@@ -36,6 +36,23 @@ Partial Public Class frmChallan285
             .elements("Interest").value = txtInterest.Text
             .elements("Penalty").value = txtPenalty.Text
             .elements("OtherTax").value = txtOther.Text
+
+            ' The total goes in the place groups, and the payment mode, as EpaymentByChrome sends them.
+            Dim p As Double
+            If txtTotal.Text = "" Then p = 0.0 Else p = CDbl(txtTotal.Text)
+            Dim m As Double = Int(p / 10000000) : If m > 0 Then .elements("Crores").value = CStr(m)
+            p = p - m * 10000000
+            m = Int(p / 100000) : If m > 0 Then .elements("Lakh").value = CStr(m)
+            p = p - m * 100000
+            m = Int(p / 1000) : If m > 0 Then .elements("Thousands").value = CStr(m)
+            p = p - m * 1000
+            m = Int(p / 100) : If m > 0 Then .elements("Hundreds").value = CStr(m)
+            p = p - m * 100
+            m = Int(p / 10) : If m > 0 Then .elements("Tens").value = CStr(m)
+            p = p - m * 10
+            .elements("Ones").value = CStr(p)
+            If radEpayImmediate.Checked = True Then .elements("PaymentMode").value = "Immediate"
+            If radEPaySubsequentDate.Checked = True Then .elements("PaymentMode").value = "SubsequentDate"
         End With
 
         Me.Cursor = Cursors.Default

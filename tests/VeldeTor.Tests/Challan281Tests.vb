@@ -241,6 +241,7 @@ Public Class Challan281Tests
                   Dim strFolder = TaxpayerDatabase()
                   Dim frm = Open281(strFolder)
                   FillChallan(frm)
+                  frm.cboState.Text = "MAHARASHTRA"
                   frm.btnEPayment.PerformClick()
                   Pump()
                   ' The browser stand-in's window shows the address and each field typed.
@@ -249,6 +250,8 @@ Public Class Challan281Tests
                   Assert.Contains(entries, Function(x) x.Contains("sendRequest(281)"))
                   Assert.Contains(entries, Function(x) x.Contains("TAN") AndAlso x.Contains("PNEA12345B"))
                   Assert.Contains(entries, Function(x) x.Contains("MajorHead") AndAlso x.Contains("0020"))
+                  Assert.Contains("0.Add_State option 21", entries)
+                  Assert.Contains("0.AssessYear = 2024-25", entries)
               End Sub)
     End Sub
 End Class

@@ -241,6 +241,9 @@ Public Class Challan284285Tests
                   Assert.Contains("Navigate javascript:sendRequest(285)", lst285)
                   Assert.Contains("0.FinancialYearId = 2023-24", lst285)
                   Assert.Contains("0.Equalization_Levy = 700", lst285)
+                  Assert.Contains("0.Hundreds = 7", lst285)
+                  Assert.Contains("0.Ones = 0", lst285)
+                  Assert.Contains("0.PaymentMode = Immediate", lst285)
               End Sub)
     End Sub
 
