@@ -466,5 +466,7 @@ ErrHandler:
 
     Private Sub btnNew_Click(sender As Object, e As EventArgs) Handles btnNew.Click
         ClearForm()
+        sprPaymentDetails_Sheet1.RowCount = 0
+        sprPaymentDetails_Sheet1.RowCount = 2
     End Sub
 End Class

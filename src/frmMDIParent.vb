@@ -319,6 +319,7 @@ Public Class frmMDIParent
     Private Sub mnuSFTAIRReturnFY201617_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
     Private Sub ChallancumReturn26QBToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChallancumReturn26QBToolStripMenuItem.Click
+        frmForm26QB.MdiParent = Me
         frmForm26QB.Show()
         frmForm26QB.BringToFront()
     End Sub

@@ -13,10 +13,10 @@ Public Class Form26QBTests
                   Dim frm = Open26QB(NewDatabase())
                   Assert.Equal(VeldeTor.My.MyProject.Forms.frmAssesseeIndex.cboFY.Text, frm.lblFY.Text)
                   Assert.Equal(MonthName(Date.Today.Month, True), frm.cboMonth.Text)
-                  Assert.True(frm.cboTransfereeState.Items.Count > 0)
+                  Assert.Equal(VeldeTor.arrStateList.Length, frm.cboTransfereeState.Items.Count)
                   Assert.Equal(frm.cboTransfereeState.Items.Count, frm.cboPropertyState.Items.Count)
                   Assert.Equal(Date.Today.ToString("dd/MM/yyyy"), frm.txtDepositDate.Text)
-                  Assert.EndsWith("- Asha Rao", frm.Text)
+                  Assert.EndsWith("Property- Asha Rao", frm.Text)
               End Sub)
     End Sub
 
@@ -33,7 +33,7 @@ Public Class Form26QBTests
                   Assert.Equal({"50000", "3750"}, Query(strFolder, "Select AmountOfTaxDeducted From [Form 26QB Details] Where TransferorPAN='PQRSX6789Z' Order By SrNo"))
 
                   frm.btnNew.PerformClick()
-                  frm.sprPaymentDetails_Sheet1.RowCount = 0
+                  Assert.Equal(0, frm.sprPaymentDetails_Sheet1.NonEmptyRowCount)
                   frm.cboMonth.SelectedIndex = -1
                   frm.cboMonth.Text = "Jun"
                   Assert.Equal({"Jun |ABCPE1234F | PQRSX6789Z"}, frm.cboChallanList.Items.Cast(Of String)())
