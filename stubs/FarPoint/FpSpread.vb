@@ -512,6 +512,11 @@ Namespace FarPoint.Win.Spread
             Return MyBase.IsInputKey(keyData)
         End Function
 
+        ''' <summary>Typed characters are the grid's (they start editing), not the form's shortcut letters.</summary>
+        Protected Overrides Function IsInputChar(ByVal charCode As Char) As Boolean
+            Return True
+        End Function
+
         ''' <summary>While a cell is edited, Enter, Tab and Escape reach the spread here rather than the form.</summary>
         Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
             If mEditor IsNot Nothing Then
@@ -751,7 +756,8 @@ Namespace FarPoint.Win.Spread
             Dim text As String = editor.Text
             RemoveHandler editor.KeyPress, AddressOf Editor_KeyPress
             RemoveHandler editor.LostFocus, AddressOf Editor_LostFocus
-            Dim hadFocus As Boolean = editor.Focused
+            ' The grid takes the focus before the editor goes, so its removal passes the focus nowhere else.
+            If editor.Focused Then Focus()
             Controls.Remove(editor)
             editor.Dispose()
             Dim sheet As SheetView = ActiveSheet
@@ -759,7 +765,6 @@ Namespace FarPoint.Win.Spread
                 Dim cell As Cell = sheet.Cells.Get(mEditRow, mEditColumn)
                 If text <> cell.Text Then cell.Text = text
             End If
-            If hadFocus Then Focus()
             Invalidate()
         End Sub
 

@@ -94,6 +94,20 @@ Public Class RegisterChartTests
               End Sub)
     End Sub
 
+    ' Types into the focused control as the message loop hands keys on: Tab as a key, the rest as
+    ' characters, each offered first to PreProcessMessage (dialog keys, shortcut letters).
+    Private Shared Sub TypeKeys(ByVal frm As Form, ByVal strKeys As String)
+        For Each ch In strKeys
+            Dim ctl As Control = frm
+            While ctl.Controls.Cast(Of Control)().Any(Function(c) c.ContainsFocus)
+                ctl = ctl.Controls.Cast(Of Control)().First(Function(c) c.ContainsFocus)
+            End While
+            Dim msg = Message.Create(ctl.Handle, If(ch = vbTab, &H100, &H102), New IntPtr(AscW(ch)), IntPtr.Zero)
+            If Not ctl.PreProcessMessage(msg) Then ctl.GetType().GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, {msg})
+            Pump()
+        Next
+    End Sub
+
     <Fact>
     Public Sub SaveWritesTheEditedBankDetailsBack()
         RunUI(Sub()
@@ -102,9 +116,12 @@ Public Class RegisterChartTests
                   Start()
                   Dim frm = OpenRegister()
                   Dim sheet = frm.sprChallanDetails1_Sheet1
-                  ' Row 1 is challan 3 (newest first).
-                  sheet.Cells(1, 12).Text = "20/05/2023"
-                  sheet.Cells(1, 13).Text = "Fort Branch"
+                  ' Row 1 is challan 3 (newest first); its date and branch are typed, Tab between.
+                  sheet.ActiveRowIndex = 1
+                  sheet.ActiveColumnIndex = 12
+                  frm.sprChallanDetails1.Focus()
+                  TypeKeys(frm, "20/05/2023" & vbTab & "City Branch" & vbTab)
+                  Assert.True(frm.sprChallanDetails1.Focused)
                   sheet.Cells(1, 14).Text = "0510002"
                   sheet.Cells(1, 15).Text = "00017"
                   sheet.Cells(2, 12).Text = "not a date"
@@ -113,7 +130,7 @@ Public Class RegisterChartTests
                   Pump()
 
                   Assert.Contains("Data Saved Successfully", Messages)
-                  Assert.Equal({"20/05/2023|Fort Branch|0510002|00017"}, Query(strFolder, "Select DateOfPayment || '|' || BankBranchName || '|' || BSRCode || '|' || ChallanSrNo From Challan Where ChallanID = 3"))
+                  Assert.Equal({"20/05/2023|City Branch|0510002|00017"}, Query(strFolder, "Select DateOfPayment || '|' || BankBranchName || '|' || BSRCode || '|' || ChallanSrNo From Challan Where ChallanID = 3"))
                   Assert.Equal({""}, Query(strFolder, "Select DateOfPayment From Challan Where ChallanID = 2"))
                   Assert.Equal("OTHER TAXES AND DUTIES ON COMMODITIES AND SERVICES", sheet.Cells(1, 6).Text)
               End Sub)
