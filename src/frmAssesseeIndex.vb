@@ -241,6 +241,8 @@ Partial Public Class frmAssesseeIndex
 
         LoadGroup()
         FillBank()
+        ' The states are listed before the first taxpayer is loaded, so its state shows.
+        cboState.Items.AddRange(arrStateList)
 
         ' LoadGroup puts "(All)" first, so index 0 lists every taxpayer. Changing the index also
         ' raises cboGroup_SelectedIndexChanged.
@@ -249,8 +251,6 @@ Partial Public Class frmAssesseeIndex
         cboFY.SelectedIndex = 0
 
         LoadAssesseeList()
-
-        cboState.Items.AddRange(arrStateList)
 
         System.Windows.Forms.Application.DoEvents()
 

@@ -201,7 +201,7 @@ Public Class Challan280282Tests
                   Assert.Equal("", ReportText("txt0020"))
                   Assert.Equal("40", ReportText("txtEduCess"))
                   Assert.Equal("1040", ReportText("txtTotal"))
-                  Assert.Equal("12 Mill Road, Near Station, Pune, Dist: Pune", ReportText("txtAddress1"))
+                  Assert.Equal("12 Mill Road, Near Station, Pune, Dist: Pune - MAHARASHTRA", ReportText("txtAddress1"))
 
                   VeldeTor.My.MyProject.Forms.frmMDIParent.Challan282ToolStripMenuItem.PerformClick()
                   Pump()

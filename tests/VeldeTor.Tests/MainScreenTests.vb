@@ -119,6 +119,7 @@ Public Class MainScreenTests
                   frm.cboBank.Text = "State Bank of India"
                   frm.cboWard.Text = "Ward 2(1), Pune"
                   frm.txtSTD1.Text = "020"
+                  frm.cboState.Text = "KERALA"
                   frm.btnSave.PerformClick()
                   Pump()
                   Assert.Equal({"Ravi K. Sharma|Pune"}, Query(strFolder, "SELECT Assessee_Name || '|' || City FROM AssesseeInfo"))
@@ -141,6 +142,9 @@ Public Class MainScreenTests
                   Assert.Equal({"Pune"}, Query(strFolder, "SELECT City FROM AssesseeInfo"))
                   frm.btnAdd.PerformClick()
                   Assert.Equal("", frm.txtSTD1.Text)
+                  ' Started again, the program shows the first taxpayer with its state.
+                  Start()
+                  Assert.Equal("KERALA", VeldeTor.My.MyProject.Forms.frmAssesseeIndex.cboState.Text)
               End Sub)
     End Sub
 
