@@ -16,6 +16,12 @@ rm -f "$out/portal-record.txt"
 python3 stubs/Portals/server.py "$out/portal/portal.crt" "$out/portal/portal.key" "$out/portal-record.txt" &
 portal=$!
 trap 'kill $portal' EXIT
+# The user's settings that Mono keeps (its registry, the file dialogs' last folder) start empty each
+# run, as for a new user: a folder remembered from an earlier run may be gone, and Mono's file dialog
+# then saves nothing.
+rm -rf "$out/home"; mkdir -p "$out/home"
+export HOME="$out/home"
 cd "$out"
 # A window manager gives the windows focus, so forms get their Activated event as on a desktop.
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" bash -c 'openbox > /dev/null 2>&1 & sleep 1; mono xunit.console.exe VeldeTor.Tests.dll -parallel none -noshadow'
+# A run that hangs (a window nobody answers) prints Mono's thread dump after 20 minutes and fails.
+MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" bash -c 'openbox > /dev/null 2>&1 & sleep 1; timeout -k 30 -s QUIT 1200 mono xunit.console.exe VeldeTor.Tests.dll -parallel none -noshadow'
