@@ -15,8 +15,7 @@ Public Class Connect
     Public sprSpreadSheet As FarPoint.Win.Spread.SheetView
     ''' <summary>
     ''' Holds four-letter bank codes mapped to bank names, filled by GetBankName. Keys match
-    ''' exactly, spaces and case included, so " AndB" matches only with its leading space and "DICG
-    ''' " is a separate key from "DICG".
+    ''' exactly, spaces and case included, so "DICG " is a separate key from "DICG".
     ''' </summary>
     Public Shared dicBankIFS As New Dictionary(Of String, String)
 
@@ -219,6 +218,7 @@ L1:
         SizeONeSp = (f.Width / 2) - (g.MeasureString(f.Text.Trim, f.Font).Width / 2)
         Dim CenteringSpace As Double
         CenteringSpace = g.MeasureString(" ", f.Font).Width
+        g.Dispose()
         Dim padString As String = " "
         Dim TotalSpaceOccupied As Integer = 0
 
@@ -246,6 +246,7 @@ L1:
         If cnChallan.State = ConnectionState.Closed Or cnChallan.State = ConnectionState.Broken Then
             ' A fresh connection object is built from strRegConnectionString here, rather than
             ' going through CheckDatabaseConnection, and it is left open.
+            cnChallan.Dispose()
             cnChallan = New OleDb.OleDbConnection(strRegConnectionString)
             cnChallan.Open()
         End If
@@ -281,7 +282,7 @@ L1:
         dicBankIFS.Add("AKJB", "Akola Janata Commercial Cooperative Bank")
         dicBankIFS.Add("ALLA", "Allahabad Bank")
         dicBankIFS.Add("AUCB", "Almora Urban Co-Operative Bank ltd")
-        dicBankIFS.Add(" AndB", " Andhra Bank")
+        dicBankIFS.Add("ANDB", " Andhra Bank")
         dicBankIFS.Add("APGB", " Andhra Pragathi Grameena Bank")
         dicBankIFS.Add("ASBL", "Apna Sahakari Bank Ltd")
         dicBankIFS.Add("ANZB", "Australia and New Zealand Banking Group Ltd")
@@ -510,6 +511,7 @@ L0:
         ' cnChallan must already exist, for example from MakeConnection, because its State is read
         ' first. A new connection object replaces it instead of reopening the old one.
         If cnChallan.State <> ConnectionState.Open Then
+            cnChallan.Dispose()
             cnChallan = New OleDb.OleDbConnection(strRegConnectionString)
             cnChallan.Open()
         End If
@@ -549,10 +551,13 @@ L0:
                     Return 13
                 Case "Limited Liability Firm"
                     Return 14
+                Case Else
+                    Return -1
             End Select
         Else
             ' Short input is compared as a number, so "3" and "03" both give 3. Numbers outside 0
             ' to 14 give -1.
+            If Not IsNumeric(strC) Then Return -1
             Select Case strC
                 Case 0
                     Return 0
