@@ -14,6 +14,7 @@ Public Class DataGateway
                 GalreRen_TDS.cnChallan.Open()
             Else
                 If GalreRen_TDS.cnChallan.State = ConnectionState.Closed Or GalreRen_TDS.cnChallan.State = ConnectionState.Broken Then
+                    GalreRen_TDS.cnChallan.Dispose()
                     GalreRen_TDS.cnChallan = New System.Data.OleDb.OleDbConnection(GalreRen_TDS.strRegConnectionString)
                     GalreRen_TDS.cnChallan.Open()
                 End If
@@ -52,9 +53,9 @@ Public Class DataGateway
             da = New OleDbDataAdapter("TableData", GalreRen_TDS.cnChallan)
 
 
-            If ds.HasChanges Then
+            If objDt.GetChanges() IsNot Nothing Then
                 cb = New OleDbCommandBuilder(da)
-                da.Update(ds)
+                noOfRowEffected = da.Update(objDt)
             End If
 
         Catch ex As Exception

@@ -93,6 +93,10 @@ Namespace Global.System.Data.OleDb
             End If
         End Sub
 
+        Public Sub Dispose()
+            Close()
+        End Sub
+
         ''' <summary>The open SQLite connection; throws as OleDb does when it is not open.</summary>
         Friend Function OpenSqlite(ByVal method As String) As SqliteConnection
             If State <> ConnectionState.Open Then
