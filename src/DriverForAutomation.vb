@@ -205,7 +205,7 @@ Public Class DriverForAutomation
 
         wEle = driver.FindElement(By.Id(ElementName))
 
-        If wEle.Text <> "" Then Return True
+        If wEle IsNot Nothing AndAlso wEle.Text <> "" Then Return True
         Return False
 
     End Function
@@ -215,7 +215,7 @@ Public Class DriverForAutomation
 
         wEle = driver.FindElement(By.CssSelector(ElementName))
 
-        If wEle.Text <> "" Then Return True
+        If wEle IsNot Nothing AndAlso wEle.Text <> "" Then Return True
         Return False
 
     End Function
@@ -270,7 +270,7 @@ Public Class DriverForAutomation
         Dim wEle As IWebElement
         Dim wEles As IList(Of IWebElement)
 
-        wEles = driver.FindElements(By.LinkText(Value2Check))
+        wEles = driver.FindElements(By.PartialLinkText(Value2Check))
 
         For Each wEle In wEles
             If wEle.Text.Contains(Value2Check) Then
@@ -629,7 +629,7 @@ Public Class DriverForAutomation
         Dim ele As IWebElement
 
         ele = driver.FindElement(By.Id(elementName))
-        ele.SendKeys(Keys.Clear)
+        ele.Clear()
 
     End Sub
     Public Sub BackSpaceKeyFire(ByVal elementName As String)
@@ -703,7 +703,7 @@ Public Class DriverForAutomation
 
         wEle = driver.FindElement(By.Id(ElementId))
 
-        If wEle IsNot Nothing Then Return wEle.GetAttribute("Innertext")
+        If wEle IsNot Nothing Then Return wEle.GetAttribute("innerText")
         Return ""
     End Function
     Public Function CheckForControlByTagName(ByVal Element As String) As Boolean
