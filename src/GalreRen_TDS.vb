@@ -575,7 +575,7 @@ L1:
                     Exit Function
                 End If
             Next
-            For intCnt = 6 To 9
+            For intCnt = 5 To 9
                 If Mid(strITDREIN, intCnt, 1) <= "/" Or Mid(strITDREIN, intCnt, 1) >= ":" Then
                     CheckITDREIN = False
                     Exit Function
@@ -1845,7 +1845,7 @@ L1:
     Public Sub CheckChallanBankMasterTable()
         On Error GoTo L1
 
-        Dim strTableName As String = "AssesseeInfo"
+        Dim strTableName As String = "TDS_ChallanBankMaster"
         DataGateway.CheckDatabaseConnection()
         Dim strsql As String = "Select * from sys.Tables where name ='" & strTableName & "'"
         Dim cmdTableName As New OleDbCommand(strsql, cnChallan)
