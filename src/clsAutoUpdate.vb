@@ -17,6 +17,8 @@ Public Class clsAutoUpdate
 
 
             Dim response As String = strReader.ReadToEnd
+            strReader.Close()
+            objWebClient.Dispose()
 
             objUpdateResp = JsonConvert.DeserializeObject(Of APIResp)(response)
 
@@ -36,7 +38,12 @@ Public Class clsAutoUpdate
                         objNotifyIcon.Visible = True
                         objNotifyIcon.ShowBalloonTip(30)
 
-                        Dim blnUpdateStatus As Boolean = GalreRenUpdate.Updater.Update(GalreRen_TDS.strUpdateLink)
+                        Try
+                            Dim blnUpdateStatus As Boolean = GalreRenUpdate.Updater.Update(GalreRen_TDS.strUpdateLink)
+                        Finally
+                            objNotifyIcon.Visible = False
+                            objNotifyIcon.Dispose()
+                        End Try
                     End If
                     If Not String.IsNullOrEmpty(objUpdateDetails.ChangesInVersion) Then
                         GalreRen_TDS.strUpdateMsg = objUpdateDetails.ChangesInVersion

@@ -21,9 +21,12 @@ Public Class VendorServiceTests
         VeldeTor.strOnlineVersion = Nothing
         VeldeTor.strUpdateLink = Nothing
         Start()
+        Balloons.Clear()
         Dim dtEnd = Date.Now.AddSeconds(20)
         While VeldeTor.My.MyProject.Forms.frmAssesseeIndex.bgUpdate.IsBusy And Date.Now < dtEnd
             Pump()
+            Balloons.AddRange(From f In Application.OpenForms.Cast(Of Form)().ToArray() Where f.GetType().Name = "BalloonWindow" Select f.Text)
+            If Balloons.Count > 0 Then Download.Released.Set()
         End While
         Pump()
         Return strServer
@@ -43,14 +46,19 @@ Public Class VendorServiceTests
         Return ver.Major & "." & ver.Minor & "." & ver.Revision
     End Function
 
-    ' The update check leaves its tray icon undisposed on a finished worker thread; Mono's finalizer
-    ' of that icon fails once the display is closed and stops the test run. Tell it to skip it.
-    Private Sub LeaveTheIconUnfinalized(ByVal frmBalloon As Form)
-        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
-        Dim hOwner = CType(frmBalloon.GetType().GetField("owner", flags).GetValue(frmBalloon), IntPtr)
-        Dim frmIcon = Control.FromHandle(hOwner)
-        GC.SuppressFinalize(frmIcon.GetType().GetField("owner", flags).GetValue(frmIcon))
-    End Sub
+    ' The texts of the tray balloons seen while the update check ran.
+    Private ReadOnly Balloons As New List(Of String)
+
+    ' Holds the update service's answer to the new setup's download (the stand-in logs each request
+    ' on the console first) until a balloon is seen, as a long download would.
+    Private Class HeldDownload
+        Inherits StringWriter
+        Public ReadOnly Released As New Threading.ManualResetEventSlim()
+        Public Overrides Sub WriteLine(ByVal value As String)
+            If value.Contains("Setup") Then Released.Wait(10000)
+        End Sub
+    End Class
+    Private ReadOnly Download As New HeldDownload
 
     ' A click on a picture, as the user gives it.
     Private Sub ClickOn(ByVal ctl As Control)
@@ -83,11 +91,13 @@ Public Class VendorServiceTests
         RunUI(Sub()
                   Dim strSetup = Path.Combine(Path.GetTempPath(), "GalreRen Challan Setup 9.9.9.exe")
                   File.Delete(strSetup)
+                  Dim conOut = Console.Out
+                  Console.SetOut(Download)
                   Dim strServer = StartWithUpdateService(ServiceFolder("9.9.9"))
+                  Console.SetOut(conOut)
                   Assert.Equal("setup 9.9.9", File.ReadAllText(strSetup))
-                  Dim frmBalloon = Application.OpenForms.Cast(Of Form).Single(Function(f) f.GetType().Name = "BalloonWindow")
-                  Assert.Contains("new Version GalreRen Challan 9.9.9", frmBalloon.Text)
-                  LeaveTheIconUnfinalized(frmBalloon)
+                  Assert.Contains("new Version GalreRen Challan 9.9.9", Balloons.Distinct().Single())
+                  Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(f) f.GetType().Name = "BalloonWindow")
 
                   Answer(DialogResult.Yes)
                   Assert.Equal({strServer & "GalreRen%20Challan%20Setup%209.9.9.exe"}, ExplorerGets(VeldeTor.My.MyProject.Forms.frmAssesseeIndex.picLiveUpdate))
