@@ -13,6 +13,12 @@ Public Class clsTracesLogin
         System.Threading.Thread.Sleep(200)
         chrome.ClickByXpath("//*[@id='proceed-link']") 'Click on Link
         While (chrome.getInnerTextbyXpath("/html/body/div[1]/div[3]/div[3]/h2") <> "BIN View")
+            If chrome.DriverClose = False Then
+                Exit Sub
+            End If
+            If chrome.Url = "" Then
+                Exit Sub
+            End If
             Application.DoEvents()
         End While
         chrome.PerformsendKeysByName("tan", frmAssesseeIndex.txtTAN.Text)
