@@ -83,15 +83,17 @@ Partial Public Class frmAssesseeIndex
             End If
 
             cboStatus.SelectedIndex = StatusCode(dr("Status").ToString)
-            ' Values 0 to 2 come from the index written by SaveAssesseeInfo; any other value is
-            ' shown as free text instead of a list choice.
+            ' Values 0 to 2 come from the index written by SaveAssesseeInfo and -1 means nothing
+            ' was chosen; any other value is shown as free text instead of a list choice.
             Select Case dr("Residential_Status").ToString
-                Case 0
+                Case "0"
                     cboResStatus.SelectedIndex = 0
-                Case 1
+                Case "1"
                     cboResStatus.SelectedIndex = 1
-                Case 2
+                Case "2"
                     cboResStatus.SelectedIndex = 2
+                Case "-1"
+                    cboResStatus.SelectedIndex = -1
                 Case Else
                     cboResStatus.Text = dr("Residential_Status").ToString
             End Select
