@@ -142,11 +142,19 @@ Partial Public Class frmAssesseeIndex
         OpenFileDialog1.ShowDialog()
 
         ' A cancelled dialog leaves FileName empty, so FromFile fails. Each failing line is
-        ' skipped and the current images stay. Every control loads its own Image from the file.
-        Me.BackgroundImage = Image.FromFile(OpenFileDialog1.FileName)
-        grpIndex.BackgroundImage = Image.FromFile(OpenFileDialog1.FileName)
-        grpToolbar.BackgroundImage = Image.FromFile(OpenFileDialog1.FileName)
-        grpSearch.BackgroundImage = Image.FromFile(OpenFileDialog1.FileName)
+        ' skipped and the current images stay. One copy of the file's image is shared by all controls.
+        Dim imgOld() As Image = {Me.BackgroundImage, grpIndex.BackgroundImage, grpToolbar.BackgroundImage, grpSearch.BackgroundImage}
+        Dim imgFile As Image = Image.FromFile(OpenFileDialog1.FileName)
+        If imgFile Is Nothing Then Exit Sub
+        Dim imgTheme As Image = New Bitmap(imgFile)
+        imgFile.Dispose()
+        Me.BackgroundImage = imgTheme
+        grpIndex.BackgroundImage = imgTheme
+        grpToolbar.BackgroundImage = imgTheme
+        grpSearch.BackgroundImage = imgTheme
+        For Each imgPrev As Image In imgOld
+            If imgPrev IsNot Nothing AndAlso imgPrev IsNot imgTheme Then imgPrev.Dispose()
+        Next
     End Sub
 
     Private Sub mskDOB_Enter(sender As Object, e As EventArgs) Handles mskDOB.Enter
@@ -542,7 +550,7 @@ Partial Public Class frmAssesseeIndex
         Dim strLike As String = ("%" & txtSearch.Text.Replace("'", "''") & "%").ToString
         strsql = "select * from AssesseeInfo" & " where " & strFlag.Trim & " like " & "'" & strLike & "'"
 
-        LoadAssesseeList()
+        picSearch_Click(Me, EventArgs.Empty)
     End Sub
 
     Private Sub txtSearch_Leave(sender As Object, e As EventArgs) Handles txtSearch.Leave
