@@ -92,7 +92,7 @@ Public Class frmChallan
                     " From Challan Where AssesseeNo IN (Select AssesseeNo From AssesseeInfo ) Order By ChallanID Desc"
             Else
                 strsql = "Select ChallanID,ChallanNo,AY,Quarter,ChallanDate,InstallmentNo, TaxApplicable,TypeOfPayment,'',Total,ChqDate,DrawnOnBank,DateOfPayment,BankBranchName,BSRCode,ChallanSrNo" & _
-            " From Challan Where AssesseeNo IN (Select AssesseeNo From AssesseeInfo Where Assessee_Group='" + cboGroup.Text.Replace("'", "''") + "') Order By ChallanID"
+            " From Challan Where AssesseeNo IN (Select AssesseeNo From AssesseeInfo Where Assessee_Group='" + cboGroup.Text.Replace("'", "''") + "'" + If(cboGroup.Text = "", " Or Assessee_Group Is Null", "") + ") Order By ChallanID"
             End If
         End If
         Dim dtChallan As DataTable = GetTable(strsql)
@@ -100,7 +100,7 @@ Public Class frmChallan
         sprChallanDetails1_Sheet1.RowCount = 0
         sprChallanDetails1_Sheet1.DataSource = dtChallan
         If dtChallan.Rows.Count > 5 Then
-            sprChallanDetails1_Sheet1.RowCount = 10
+            sprChallanDetails1_Sheet1.RowCount = dtChallan.Rows.Count
         End If
         For i = 0 To sprChallanDetails1_Sheet1.NonEmptyRowCount - 1
             ' The same tax code means different text under each challan number, for example 0020
