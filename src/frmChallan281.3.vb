@@ -12,7 +12,6 @@ Partial Public Class frmChallan281
     Private Sub FillNatureOfPayment()
         cboNatureOfPayment.Items.Clear()
         cboNatureOfPayment.Items.Add("92A - 192   - Payment to Govt. Employees other than Union Government Employee")
-        cboNatureOfPayment.Items.Add("92A - 192   - Payment to Govt. Employees other than Union Government Employee")
         cboNatureOfPayment.Items.Add("92B - 192   - Payment of Employees other than Govt. Employees")
         cboNatureOfPayment.Items.Add("193 - 193   - Interest on securities")
         cboNatureOfPayment.Items.Add("194 - 194   - Dividend")
@@ -332,6 +331,10 @@ Partial Public Class frmChallan281
         ' A fresh report is loaded for every preview. Populate281 only sets some fields
         ' conditionally, such as the company tick and the lakh words, so a reused report could
         ' keep text from an earlier preview.
+        If ReportToView IsNot Nothing Then
+            ReportToView.Close()
+            ReportToView.Dispose()
+        End If
         ReportToView = Nothing
         ReportToView = New ReportDocument
         ' The report must be loaded before Populate281, because the text fields are looked up in
@@ -360,13 +363,17 @@ Partial Public Class frmChallan281
 
     ''' <summary>
     ''' This rebuilds a hyphen-separated section into the list's " - " and "  - " layout so the
-    ''' combo text matches the list entries. Only the first three hyphen-separated parts are used.
+    ''' combo text matches the list entries. Hyphens after the second stay in the description, and
+    ''' a list entry that matches apart from spacing is used as the combo text.
     ''' </summary>
     Private Sub IfNatureNotLoaded(ByVal strSec As String)
 
         If strSec.Contains("-") = True Then
-            Dim values = strSec.Split("-"c)
+            Dim values = strSec.Split(New Char() {"-"c}, 3)
             strSec = Trim(values(0)) & " - " & Trim(values(1)) & "  - " & Trim(values(2))
+            For Each item As Object In cboNatureOfPayment.Items
+                If item.ToString().Replace(" ", "") = strSec.Replace(" ", "") Then strSec = item.ToString()
+            Next
             cboNatureOfPayment.Text = strSec
         End If
     End Sub

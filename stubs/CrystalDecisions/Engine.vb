@@ -93,6 +93,15 @@ Namespace CrystalDecisions.CrystalReports.Engine
                 Return m_Definition IsNot Nothing
             End Get
         End Property
+
+        ''' <summary>Unloads the report; a viewer or print of it then has nothing to show.</summary>
+        Public Sub Close()
+            m_Definition = Nothing
+        End Sub
+
+        Public Sub Dispose()
+            Close()
+        End Sub
     End Class
 
     Public Class ReportDefinition

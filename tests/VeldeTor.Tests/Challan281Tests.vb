@@ -53,7 +53,7 @@ Public Class Challan281Tests
                   Assert.Equal("Asha Traders", frm.txtName.Text)
                   Assert.Equal("12 Main Rd", frm.txtAddress1.Text)
                   Assert.Equal("2024-2025", frm.cboAY.Text)
-                  Assert.Equal(52, frm.cboNatureOfPayment.Items.Count)
+                  Assert.Equal(51, frm.cboNatureOfPayment.Items.Count)
                   Assert.Equal(New Object() {"2024-2025 | Company | 500 | 1"}, frm.cboChallanList.Items.Cast(Of Object)().ToArray())
               End Sub)
     End Sub
@@ -145,10 +145,10 @@ Public Class Challan281Tests
 
                   frm.btnCustomize.PerformClick()
                   frm.chkSelectALL.Checked = True
-                  Assert.True(Enumerable.Range(0, 52).All(Function(r) frm.sprList_Sheet1.Cells(r, 0).Value = True))
+                  Assert.True(Enumerable.Range(0, 51).All(Function(r) frm.sprList_Sheet1.Cells(r, 0).Value = True))
                   frm.chkSelectALL.Checked = False
-                  frm.sprList_Sheet1.Cells(3, 0).Value = True
-                  frm.sprList_Sheet1.Cells(8, 0).Value = True
+                  frm.sprList_Sheet1.Cells(2, 0).Value = True
+                  frm.sprList_Sheet1.Cells(7, 0).Value = True
                   frm.btnSaveCustomeList.PerformClick()
                   Pump()
                   Assert.False(frm.pnlCustomList.Visible)
@@ -158,9 +158,9 @@ Public Class Challan281Tests
                   ' The next opening reads the list back: the combo and the ticks in the panel.
                   frm = Open281(strFolder)
                   Assert.Equal({"193 - 193   - Interest on securities", "94C - 194C  - Payment of contractors and sub-contractors"}, frm.cboNatureOfPayment.Items.Cast(Of String)().ToArray())
-                  Assert.Equal(52, frm.sprList_Sheet1.RowCount)
-                  Assert.True(frm.sprList_Sheet1.Cells(8, 0).Value = True)
-                  Assert.False(frm.sprList_Sheet1.Cells(9, 0).Value = True)
+                  Assert.Equal(51, frm.sprList_Sheet1.RowCount)
+                  Assert.True(frm.sprList_Sheet1.Cells(7, 0).Value = True)
+                  Assert.False(frm.sprList_Sheet1.Cells(8, 0).Value = True)
 
                   ' A saved challan whose nature is off the list shows it and keeps it when saved.
                   frm.cboChallanList.SelectedIndex = 0
