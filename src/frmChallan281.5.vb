@@ -106,6 +106,7 @@ Partial Public Class frmChallan281
         ' Chrome is used when no browser has been chosen.
         If strWebbrowser = Nothing Then strWebbrowser = "Chrome"
         Dim objDriver As DriverForAutomation = New DriverForAutomation(strWebbrowser)
+        Try
         objDriver.Navigate("https://onlineservices.tin.egov-nsdl.com/etaxnew/tdsnontds.jsp")
 
         ' The page script opens the 281 form first, so the fields below exist before they are
@@ -155,8 +156,10 @@ Partial Public Class frmChallan281
         ElseIf radRegularAssessment.Checked = True Then
             objDriver.PerformXPath("//input[@value='400']") 'FOR RADIOBUTTON
         End If
-        ' The driver is disposed only after every field is sent.
+        Finally
+        ' The driver is disposed once filling ends, whether or not every field was sent.
         objDriver.DisposeForDriver(strWebbrowser)
+        End Try
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
