@@ -12,7 +12,7 @@ Partial Public Class frmChallan284
         End If
     End Sub
     Private Sub WebEPayment()
-        On Error Resume Next
+        On Error GoTo WebError
         Me.Cursor = Cursors.WaitCursor
         Dim strChallanPayment As String = "https://onlineservices.tin.egov-nsdl.com/etaxnew/tdsnontds.jsp"
         frmWeb.WebBrowser1.ScriptErrorsSuppressed = True
@@ -42,6 +42,10 @@ Partial Public Class frmChallan284
         frmWeb.Show()
         frmWeb.BringToFront()
         Me.Cursor = Cursors.Default
+        Exit Sub
+WebError:
+        Me.Cursor = Cursors.Default
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
     End Sub
 
     Private Sub btnEPaymentWeb_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEPaymentWeb.MouseHover
