@@ -151,11 +151,11 @@ Partial Public Class frmForm26QB
 
     ''' <summary>
     ''' Sheet columns: 0 amount paid, 1 date of payment, 2 rate, 3 tax deducted, 4 date of
-    ''' deduction. Only an edit in column 0 or 4 recomputes the row's tax; an edit in column 3 only
+    ''' deduction. Only an edit in column 0, 1 or 4 recomputes the row's tax; an edit in column 3 only
     ''' re-totals.
     ''' </summary>
     Private Sub sprPaymentDetails_Sheet1_CellChanged(sender As Object, e As FarPoint.Win.Spread.SheetViewEventArgs) Handles sprPaymentDetails_Sheet1.CellChanged
-        If e.Column = 0 Or e.Column = 4 Then
+        If e.Column = 0 Or e.Column = 1 Or e.Column = 4 Then
             txtTotalAmtPaid.Text = 0
             Dim intR As Integer
             ' Totals run over NonEmptyRowCount, so blank rows at the end are not added; Val turns
