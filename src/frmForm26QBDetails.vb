@@ -154,6 +154,7 @@ Partial Public Class frmForm26QB
         ReDim strFields(100)
         dt = New DataTable()
 
+        Try
         Do While oReader.EndOfStream = False
             strData = oReader.ReadLine()
 
@@ -166,9 +167,9 @@ Partial Public Class frmForm26QB
             ' Blank lines are skipped but still counted, so the header rule above depends only on
             ' the physical first line.
             If strData <> "" And lnRowCount >= 2 Then
-                ' The table is fetched once, right after the delete, so it arrives empty but
+                ' The table is fetched once, at the first data line after the delete, so it arrives empty but
                 ' carries the column layout the new rows need.
-                If lnRowCount = 2 Then
+                If dt.Columns.Count = 0 Then
                     ' Select Vacant Table Structure
                     strSql = "Select * From [Form 26QB Details] Where AssesseeNo = " & lnAssesseeNo.ToString &
                         " And FY ='" & Replace(lblFY.Text, "'", "''") & "' And ForMonth='" & Replace(cboMonth.Text, "'", "''") & "' And TransfereePAN='" & Replace(txtTransfereePAN.Text, "'", "''") & "' And TransferorPAN='" & Replace(txtTransferorPAN.Text, "'", "''") & "'"
@@ -219,7 +220,9 @@ Partial Public Class frmForm26QB
             End If
             lnRowCount = lnRowCount + 1
         Loop
+        Finally
         oReader.Close()
+        End Try
         ' The new rows are saved in one batch after the whole file has been read, so a failure
         ' here leaves the table already cleared.
         UpdateDataSet(strSql, dt)
@@ -250,6 +253,7 @@ Partial Public Class frmForm26QB
             strWebbrowser = "Chrome"
         End If
         Dim driver = New DriverForAutomation(strWebbrowser)
+        Try
         driver.Navigate("https://onlineservices.tin.egov-nsdl.com/etaxnew/tdsnontds.jsp")
 
 
@@ -338,7 +342,7 @@ Partial Public Class frmForm26QB
         driver.PerformXPathSendKey("//*[@id='p_Add_Line1']", txtPropertyFlat.Text)
         driver.PerformXPathSendKey("//*[@id='div_p_Add_Line3_error']/div/input", txtPropertyRoad.Text)
         driver.PerformXPathSendKey("//*[@id='div_p_Add_Line5_error']/div/input", txtPropertyCity.Text)
-        driver.PerformXPathSendKey("//*[@id='div_p_Add_State_error']/div/select", cboPropertyState.Text)
+        driver.PerformDropdownselectByTextByXPath("//*[@id='div_p_Add_State_error']/div/select", cboPropertyState.Text)
         driver.PerformXPathSendKey("//*[@id='div_p_Add_PIN_error']/div/input", txtPropertyPIN.Text)
         ' An agreement date that cannot be parsed is skipped, which leaves the page's date
         ' dropdowns untouched.
@@ -383,8 +387,8 @@ Partial Public Class frmForm26QB
         End If
 
         Dim DivRes, DivRem As Double
-        ' CDbl throws if the amount box is empty or not numeric, and the error ends the run with
-        ' the browser left open.
+        ' CDbl throws if the amount box is empty or not numeric, and the error ends the run after
+        ' the driver is closed.
         DivRem = CDbl(txtTotalAmtPaid.Text)
         ' This splits the amount into Indian place values. For example, 12,345,678 gives 1 crore,
         ' 23 lakh, 45 thousand, 6 hundreds, 7 tens and 8 ones.
@@ -412,7 +416,7 @@ Partial Public Class frmForm26QB
         DivRem = DivRem - (DivRes * 100)
         DivRes = Int(DivRem / 10)   'Tens
         driver.PerformDropdownselectByTextByXPath("/html/body/div[2]/div[2]/div[2]/div[2]/div/section/div/form/div/div[2]/section[3]/div[20]/div/select", DivRes)
-        DivRem = DivRem - (DivRes * 10)
+        DivRem = Int(DivRem - (DivRes * 10))
 
         driver.PerformDropdownselectByTextByXPath("//*[@id='div_ONES_error']/div/select", DivRem)
         ' The full amount is also typed as a figure, next to the dropdowns that spell it out digit
@@ -422,9 +426,10 @@ Partial Public Class frmForm26QB
         driver.PerformXPathSendKey("//*[@id='div_interest_error']/div/input", txtInterest.Text)
         driver.PerformXPathSendKey("//*[@id='div_fee_error']/div/input", txtFee.Text)
 
-        ' Only a run that reaches this line closes the driver; the early returns above leave it
-        ' open.
+        Finally
+        ' The driver is closed on every exit, including the early returns above.
         driver.DisposeForDriver(strWebbrowser)
+        End Try
     End Sub
 
     Private Sub LoadList()
