@@ -179,7 +179,7 @@ Public Class frmMDIParent
                     frmChallan285.BringToFront()
                     frmChallan285.btnBankMaster.Enabled = False
                     frmChallan285.btnDelete.Enabled = False
-                    frmChallan284.btnEPayment.Enabled = False
+                    frmChallan285.btnEPayment.Enabled = False
                     frmChallan285.btnEPaymentWeb.Enabled = False
                     frmChallan285.btnNew.Enabled = False
                     frmChallan285.btnPreview.Enabled = False
