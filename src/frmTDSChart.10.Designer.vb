@@ -127,7 +127,7 @@ Partial Class frmTDSChart
         Me.sprSalaryFY18_Sheet1.Cells.Get(42, 11).BackColor = System.Drawing.Color.FromArgb(CType(CType(252, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(231, Byte), Integer))
         Me.sprSalaryFY18_Sheet1.Cells.Get(42, 11).Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
         Me.sprSalaryFY18_Sheet1.Cells.Get(42, 11).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        Me.sprSalaryFY18_Sheet1.Cells.Get(42, 11).Value = "5.304"
+        Me.sprSalaryFY18_Sheet1.Cells.Get(42, 11).Value = "2.1216"
         Me.sprSalaryFY18_Sheet1.Cells.Get(42, 11).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
         Me.sprSalaryFY18_Sheet1.Cells.Get(43, 0).BackColor = System.Drawing.Color.FromArgb(CType(CType(226, Byte), Integer), CType(CType(254, Byte), Integer), CType(CType(253, Byte), Integer))
         Me.sprSalaryFY18_Sheet1.Cells.Get(43, 0).Value = "194O"
