@@ -416,7 +416,7 @@ Partial Class frmTDSChart
         Me.sprTCSFY18_Sheet1.Cells.Get(2, 11).ColumnSpan = 3
         Me.sprTCSFY18_Sheet1.Cells.Get(2, 11).Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
         Me.sprTCSFY18_Sheet1.Cells.Get(2, 11).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        Me.sprTCSFY18_Sheet1.Cells.Get(2, 11).Value = "Non-Resident co-operative society / firm"
+        Me.sprTCSFY18_Sheet1.Cells.Get(2, 11).Value = "Non-Resident Company"
         Me.sprTCSFY18_Sheet1.Cells.Get(2, 11).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
         Me.sprTCSFY18_Sheet1.Cells.Get(3, 3).BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
         CellType38.Multiline = True
