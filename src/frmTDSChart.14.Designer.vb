@@ -154,7 +154,7 @@ Partial Class frmTDSChart
         Me.sprTCSFY18_Sheet1.Cells.Get(5, 13).Value = 1.092
         Me.sprTCSFY18_Sheet1.Cells.Get(5, 13).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
         Me.sprTCSFY18_Sheet1.Cells.Get(6, 0).BackColor = System.Drawing.Color.FromArgb(CType(CType(226, Byte), Integer), CType(CType(254, Byte), Integer), CType(CType(253, Byte), Integer))
-        Me.sprTCSFY18_Sheet1.Cells.Get(6, 0).RowSpan = 8
+        Me.sprTCSFY18_Sheet1.Cells.Get(5, 0).RowSpan = 8
         Me.sprTCSFY18_Sheet1.Cells.Get(6, 1).BackColor = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(253, Byte), Integer))
         Me.sprTCSFY18_Sheet1.Cells.Get(6, 1).Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.sprTCSFY18_Sheet1.Cells.Get(6, 1).Value = "b"
