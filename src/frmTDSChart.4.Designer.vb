@@ -488,7 +488,7 @@ Partial Class frmTDSChart
         sprSalary_Sheet1.Cells.Get(37, 10).BackColor = System.Drawing.Color.FromArgb(CType(CType(252, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(231, Byte), Integer))
         sprSalary_Sheet1.Cells.Get(38, 1).BackColor = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(253, Byte), Integer))
         sprSalary_Sheet1.Cells.Get(38, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
-        sprSalary_Sheet1.Cells.Get(38, 1).Value = "b"
+        sprSalary_Sheet1.Cells.Get(38, 1).Value = "c"
         sprSalary_Sheet1.Cells.Get(38, 1).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
         sprSalary_Sheet1.Cells.Get(38, 2).BackColor = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(253, Byte), Integer))
         sprSalary_Sheet1.Cells.Get(38, 2).Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
