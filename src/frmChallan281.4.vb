@@ -400,8 +400,8 @@ Partial Public Class frmChallan281
     End Sub
 
     Private Sub WebEPayment()
-        ' From here on, any error is skipped silently and the next statement runs.
-        On Error Resume Next
+        ' From here on, any error ends the run with its message.
+        On Error GoTo WebError
         Dim strURL As String
         Dim frmObj As New frmWeb
         strURL = "https://onlineservices.tin.egov-nsdl.com/etaxnew/tdsnontds.jsp"
@@ -439,6 +439,9 @@ Partial Public Class frmChallan281
         ' The window is shown only after both loads have finished.
         frmObj.Show()
         frmObj.BringToFront()
+        Exit Sub
+WebError:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
     End Sub
 
     Private Sub chkSelectALL_CheckedChanged(sender As Object, e As EventArgs) Handles chkSelectALL.CheckedChanged

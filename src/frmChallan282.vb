@@ -443,7 +443,7 @@ Partial Public Class frmChallan282
 
     ''' <summary>Opens the 282 challan page in the program's web form, as Challans 284 and 285 do.</summary>
     Private Sub WebEPayment()
-        On Error Resume Next
+        On Error GoTo WebError
         Me.Cursor = Cursors.WaitCursor
         frmWeb.WebBrowser1.ScriptErrorsSuppressed = True
 
@@ -465,5 +465,9 @@ Partial Public Class frmChallan282
         frmWeb.Show()
         frmWeb.BringToFront()
         Me.Cursor = Cursors.Default
+        Exit Sub
+WebError:
+        Me.Cursor = Cursors.Default
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
     End Sub
 End Class

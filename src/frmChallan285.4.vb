@@ -342,9 +342,8 @@ Partial Public Class frmChallan285
     End Sub
     Private Sub WebEPayment()
 
-        ' Errors are skipped here too, so the web form is still shown and the cursor restored if a
-        ' step fails.
-        On Error Resume Next
+        ' An error ends the run with its message, and the cursor is restored.
+        On Error GoTo WebError
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -377,6 +376,10 @@ Partial Public Class frmChallan285
         frmWeb.Show()
         frmWeb.BringToFront()
         Me.Cursor = Cursors.Default
+        Exit Sub
+WebError:
+        Me.Cursor = Cursors.Default
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
     End Sub
     Private Sub btnEPaymentWeb_MouseHover(sender As Object, e As EventArgs) Handles btnEPaymentWeb.MouseHover
 
