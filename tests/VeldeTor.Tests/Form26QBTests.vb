@@ -130,6 +130,10 @@ Public Class Form26QBTests
                   frm.txtFee.Text = "500"
                   Assert.Equal("58000", frm.txtTotalPayment.Text)
                   Assert.Equal(AmtToWords(58000), frm.txtAmtInWords.Text)
+                  ' A payment date changed afterwards takes the row to that date's rate.
+                  sheet.Cells(1, 1).Text = "01/06/2021"
+                  Assert.Equal("1", frm.txtTDSPer.Text)
+                  Assert.Equal("60000", frm.txtTDS.Text)
               End Sub)
     End Sub
 
@@ -155,6 +159,14 @@ Public Class Form26QBTests
                   Assert.Equal("10/07/2021", frm.sprPaymentDetails_Sheet1.Cells(1, 1).Text)
                   Assert.Equal("50000", frm.txtTDS.Text)
                   Assert.Equal({"2"}, Query(strFolder, "Select Count(*) From [Form 26QB Details] Where TransfereePAN='ABCPE1234F'"))
+
+                  ' A blank line after the heading: the rows below it are still read.
+                  File.WriteAllText(strFile, "Amount" & vbCrLf & vbCrLf & "4000000" & vbTab & "12/07/2021" & vbTab & "1" & vbTab & "40000" & vbTab & "12/07/2021" & vbCrLf)
+                  ChooseFile(strFile)
+                  Answer(DialogResult.Yes)
+                  frm.btnImportTabDelimitedFile.PerformClick()
+                  Pump()
+                  Assert.Equal({"4000000"}, Query(strFolder, "Select AmtPaid From [Form 26QB Details] Where TransfereePAN='ABCPE1234F'"))
               End Sub)
     End Sub
 
