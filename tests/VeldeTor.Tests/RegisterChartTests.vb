@@ -78,7 +78,10 @@ Public Class RegisterChartTests
     <Fact>
     Public Sub RegisterListsTheSelectedTaxpayerOrAGroup()
         RunUI(Sub()
-                  WriteSettings(DatabaseWithChallans())
+                  Dim strFolder = DatabaseWithChallans()
+                  Query(strFolder, "Insert Into AssesseeInfo (AssesseeNo, Assessee_Name, HideFlag) Values (3, 'Chetan Rao', 0)")
+                  Query(strFolder, "Insert Into Challan (ChallanID, AssesseeNo, ChallanNo, AY, Total) Values (5, 3, 'ITNS280', '2024-2025', 500)")
+                  WriteSettings(strFolder)
                   Start()
                   Dim lst = VeldeTor.My.MyProject.Forms.frmAssesseeIndex.lstList
                   lst.Items.Cast(Of ListViewItem)().First(Function(it) it.Text = "Bina Mills").Selected = True
@@ -91,6 +94,10 @@ Public Class RegisterChartTests
                   frm.cboGroup.Text = "Delhi"
                   Pump()
                   Assert.Equal({"1", "2", "3"}, Column(frm, 0))
+                  ' The blank entry stands for taxpayers with no group.
+                  frm.cboGroup.SelectedIndex = frm.cboGroup.Items.IndexOf("")
+                  Pump()
+                  Assert.Equal({"5"}, Column(frm, 0))
               End Sub)
     End Sub
 
