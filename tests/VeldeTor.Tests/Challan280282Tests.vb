@@ -243,7 +243,7 @@ Public Class Challan280282Tests
               End Sub)
     End Sub
 
-    ' Needs the Challan Register to read the "ITNS" prefix the challan forms store (issue 4).
+    ' Needs the Challan Register to read the "ITNS" prefix the challan forms store.
     <Fact>
     Public Sub ChallanRegisterShowsThe280And282ChallansWithTheirLabels()
         RunUI(Sub()
