@@ -107,58 +107,58 @@ Partial Public Class frmChallan281
         If strWebbrowser = Nothing Then strWebbrowser = "Chrome"
         Dim objDriver As DriverForAutomation = New DriverForAutomation(strWebbrowser)
         Try
-        objDriver.Navigate("https://onlineservices.tin.egov-nsdl.com/etaxnew/tdsnontds.jsp")
+            objDriver.Navigate("https://onlineservices.tin.egov-nsdl.com/etaxnew/tdsnontds.jsp")
 
-        ' The page script opens the 281 form first, so the fields below exist before they are
-        ' filled.
-        objDriver.PerformScript("sendRequest(281)")
-        If radCompany.Checked = True Then
-            objDriver.PerformXPath("//input[@name='MajorHead'][@value='0020']") 'FOR RADIOBUTTON
-        Else
-            objDriver.PerformXPath("//input[@name='MajorHead'][@value='0021']") 'FOR RADIOBUTTON
-        End If
+            ' The page script opens the 281 form first, so the fields below exist before they are
+            ' filled.
+            objDriver.PerformScript("sendRequest(281)")
+            If radCompany.Checked = True Then
+                objDriver.PerformXPath("//input[@name='MajorHead'][@value='0020']") 'FOR RADIOBUTTON
+            Else
+                objDriver.PerformXPath("//input[@name='MajorHead'][@value='0021']") 'FOR RADIOBUTTON
+            End If
 
-        If radTaxPayer.Checked = True Then
-            objDriver.PerformXPath("//input[@name='MinorHead'][@value='200']") 'FOR RADIOBUTTON
-        ElseIf radRegularAssessment.Checked = True Then
-            objDriver.PerformXPath("//input[@name='MinorHead'][@value='400']") 'FOR RADIOBUTTON
-        End If
+            If radTaxPayer.Checked = True Then
+                objDriver.PerformXPath("//input[@name='MinorHead'][@value='200']") 'FOR RADIOBUTTON
+            ElseIf radRegularAssessment.Checked = True Then
+                objDriver.PerformXPath("//input[@name='MinorHead'][@value='400']") 'FOR RADIOBUTTON
+            End If
 
-        objDriver.PerformsendKeysByName("Add_Line1", txtAddress1.Text)
-        objDriver.PerformsendKeysByName("Add_Line2", txtAddress2.Text)
-        objDriver.PerformsendKeysByName("Add_Line3", txtAddress3.Text)
-        objDriver.PerformsendKeysByName("Add_Line4", txtAddress4.Text)
-        objDriver.PerformsendKeysByName("Add_Line5", txtAddress5.Text)
-        objDriver.PerformsendKeysByName("Add_PIN", txtPin.Text)
-        ' State names are uppercased to match the option text in the portal dropdown.
-        objDriver.PerformDropdownselectByTextByXPath("//*[@id='div_state_error']/div/select", cboState.Text.ToUpper())
-        ' The portal lists years in short form: "2019-2020" becomes "2019-20".
-        objDriver.PerformDropdownselectByTextByXPath("//*[@id='div_assessment_error']/div/select", cboAY.Text.Replace("-20", "-"))
+            objDriver.PerformsendKeysByName("Add_Line1", txtAddress1.Text)
+            objDriver.PerformsendKeysByName("Add_Line2", txtAddress2.Text)
+            objDriver.PerformsendKeysByName("Add_Line3", txtAddress3.Text)
+            objDriver.PerformsendKeysByName("Add_Line4", txtAddress4.Text)
+            objDriver.PerformsendKeysByName("Add_Line5", txtAddress5.Text)
+            objDriver.PerformsendKeysByName("Add_PIN", txtPin.Text)
+            ' State names are uppercased to match the option text in the portal dropdown.
+            objDriver.PerformDropdownselectByTextByXPath("//*[@id='div_state_error']/div/select", cboState.Text.ToUpper())
+            ' The portal lists years in short form: "2019-2020" becomes "2019-20".
+            objDriver.PerformDropdownselectByTextByXPath("//*[@id='div_assessment_error']/div/select", cboAY.Text.Replace("-20", "-"))
 
-        objDriver.PerformsendKeysByName("TAN", txtTAN.Text)
-        objDriver.PerformsendKeysByName("Add_EMAIL", txtEmail.Text)
+            objDriver.PerformsendKeysByName("TAN", txtTAN.Text)
+            objDriver.PerformsendKeysByName("Add_EMAIL", txtEmail.Text)
 
-        objDriver.PerformsendKeysByName("Add_MOBILE", txtMobile.Text)
-        ' Only the first three characters of the chosen item are sent, as the nature of payment
-        ' code.
-        If cboNatureOfPayment.SelectedIndex >= 0 Then
-            objDriver.PerformsendKeysByName("NaturePayment", EncodeNatureOfPayment(cboNatureOfPayment.Text.Substring(0, 3)))
-        End If
+            objDriver.PerformsendKeysByName("Add_MOBILE", txtMobile.Text)
+            ' Only the first three characters of the chosen item are sent, as the nature of payment
+            ' code.
+            If cboNatureOfPayment.SelectedIndex >= 0 Then
+                objDriver.PerformsendKeysByName("NaturePayment", EncodeNatureOfPayment(cboNatureOfPayment.Text.Substring(0, 3)))
+            End If
 
-        If radCompany.Checked = True Then
-            objDriver.PerformXPath("//input[@value='0020']") 'FOR RADIOBUTTON
-        Else
-            objDriver.PerformXPath("//input[@value='0021']") 'FOR RADIOBUTTON
-        End If
+            If radCompany.Checked = True Then
+                objDriver.PerformXPath("//input[@value='0020']") 'FOR RADIOBUTTON
+            Else
+                objDriver.PerformXPath("//input[@value='0021']") 'FOR RADIOBUTTON
+            End If
 
-        If radTaxPayer.Checked = True Then
-            objDriver.PerformXPath("//input[@value='200']") 'FOR RADIOBUTTON
-        ElseIf radRegularAssessment.Checked = True Then
-            objDriver.PerformXPath("//input[@value='400']") 'FOR RADIOBUTTON
-        End If
+            If radTaxPayer.Checked = True Then
+                objDriver.PerformXPath("//input[@value='200']") 'FOR RADIOBUTTON
+            ElseIf radRegularAssessment.Checked = True Then
+                objDriver.PerformXPath("//input[@value='400']") 'FOR RADIOBUTTON
+            End If
         Finally
-        ' The driver is disposed once filling ends, whether or not every field was sent.
-        objDriver.DisposeForDriver(strWebbrowser)
+            ' The driver is disposed once filling ends, whether or not every field was sent.
+            objDriver.DisposeForDriver(strWebbrowser)
         End Try
     End Sub
 

@@ -155,73 +155,73 @@ Partial Public Class frmForm26QB
         dt = New DataTable()
 
         Try
-        Do While oReader.EndOfStream = False
-            strData = oReader.ReadLine()
+            Do While oReader.EndOfStream = False
+                strData = oReader.ReadLine()
 
-            If lnRowCount = 1 Then
-                ' Clear Existing Table
-                strSql = "Delete From [Form 26QB Details] Where AssesseeNo = " & lnAssesseeNo.ToString &
-                    " And FY ='" & Replace(lblFY.Text, "'", "''") & "' And ForMonth='" & Replace(cboMonth.Text, "'", "''") & "' And TransfereePAN='" & Replace(txtTransfereePAN.Text, "'", "''") & "' And TransferorPAN='" & Replace(txtTransferorPAN.Text, "'", "''") & "'"
-                RunSql(strSql)
-            End If
-            ' Blank lines are skipped but still counted, so the header rule above depends only on
-            ' the physical first line.
-            If strData <> "" And lnRowCount >= 2 Then
-                ' The table is fetched once, at the first data line after the delete, so it arrives empty but
-                ' carries the column layout the new rows need.
-                If dt.Columns.Count = 0 Then
-                    ' Select Vacant Table Structure
-                    strSql = "Select * From [Form 26QB Details] Where AssesseeNo = " & lnAssesseeNo.ToString &
+                If lnRowCount = 1 Then
+                    ' Clear Existing Table
+                    strSql = "Delete From [Form 26QB Details] Where AssesseeNo = " & lnAssesseeNo.ToString &
                         " And FY ='" & Replace(lblFY.Text, "'", "''") & "' And ForMonth='" & Replace(cboMonth.Text, "'", "''") & "' And TransfereePAN='" & Replace(txtTransfereePAN.Text, "'", "''") & "' And TransferorPAN='" & Replace(txtTransferorPAN.Text, "'", "''") & "'"
-                    dt = GetTable(strSql)
+                    RunSql(strSql)
                 End If
-                strFields = Split(strData, vbTab)
-                Dim dr As DataRow
-                iFieldCount = strFields.Length
-
-                ' Val returns 0 for text that does not start with a number, so a line whose amount
-                ' is missing, zero or non-numeric is dropped without notice.
-                If Val(strFields(0).ToString.Trim) > 0 Then
-                    dr = dt.NewRow
-                    Application.DoEvents()
-
-                    dr("AssesseeNo") = lnAssesseeNo.ToString
-                    dr("FY") = lblFY.Text
-                    dr("ForMonth") = cboMonth.Text
-                    dr("TransfereePAN") = txtTransfereePAN.Text
-                    dr("TransferorPAN") = txtTransferorPAN.Text
-
-                    dr("AmtPaid") = Val(strFields(0).ToString.Trim)
-
-                    ' Short lines are allowed: any trailing field that is absent becomes an empty
-                    ' date or a zero amount instead of raising an index error.
-                    If iFieldCount > 1 Then
-                        dr("DateOfPayment") = strFields(1).ToString.Trim
-                    Else
-                        dr("DateOfPayment") = ""
+                ' Blank lines are skipped but still counted, so the header rule above depends only on
+                ' the physical first line.
+                If strData <> "" And lnRowCount >= 2 Then
+                    ' The table is fetched once, at the first data line after the delete, so it arrives empty but
+                    ' carries the column layout the new rows need.
+                    If dt.Columns.Count = 0 Then
+                        ' Select Vacant Table Structure
+                        strSql = "Select * From [Form 26QB Details] Where AssesseeNo = " & lnAssesseeNo.ToString &
+                            " And FY ='" & Replace(lblFY.Text, "'", "''") & "' And ForMonth='" & Replace(cboMonth.Text, "'", "''") & "' And TransfereePAN='" & Replace(txtTransfereePAN.Text, "'", "''") & "' And TransferorPAN='" & Replace(txtTransferorPAN.Text, "'", "''") & "'"
+                        dt = GetTable(strSql)
                     End If
-                    If iFieldCount > 2 Then
-                        dr("Rate") = Val(strFields(2).ToString.Trim)
-                    Else
-                        dr("Rate") = 0
+                    strFields = Split(strData, vbTab)
+                    Dim dr As DataRow
+                    iFieldCount = strFields.Length
+
+                    ' Val returns 0 for text that does not start with a number, so a line whose amount
+                    ' is missing, zero or non-numeric is dropped without notice.
+                    If Val(strFields(0).ToString.Trim) > 0 Then
+                        dr = dt.NewRow
+                        Application.DoEvents()
+
+                        dr("AssesseeNo") = lnAssesseeNo.ToString
+                        dr("FY") = lblFY.Text
+                        dr("ForMonth") = cboMonth.Text
+                        dr("TransfereePAN") = txtTransfereePAN.Text
+                        dr("TransferorPAN") = txtTransferorPAN.Text
+
+                        dr("AmtPaid") = Val(strFields(0).ToString.Trim)
+
+                        ' Short lines are allowed: any trailing field that is absent becomes an empty
+                        ' date or a zero amount instead of raising an index error.
+                        If iFieldCount > 1 Then
+                            dr("DateOfPayment") = strFields(1).ToString.Trim
+                        Else
+                            dr("DateOfPayment") = ""
+                        End If
+                        If iFieldCount > 2 Then
+                            dr("Rate") = Val(strFields(2).ToString.Trim)
+                        Else
+                            dr("Rate") = 0
+                        End If
+                        If iFieldCount > 3 Then
+                            dr("AmountOfTaxDeducted") = Val(strFields(3).ToString.Trim)
+                        Else
+                            dr("AmountOfTaxDeducted") = 0
+                        End If
+                        If iFieldCount > 4 Then
+                            dr("DateOfDeduction") = strFields(4).ToString.Trim
+                        Else
+                            dr("DateOfDeduction") = ""
+                        End If
+                        dt.Rows.Add(dr)
                     End If
-                    If iFieldCount > 3 Then
-                        dr("AmountOfTaxDeducted") = Val(strFields(3).ToString.Trim)
-                    Else
-                        dr("AmountOfTaxDeducted") = 0
-                    End If
-                    If iFieldCount > 4 Then
-                        dr("DateOfDeduction") = strFields(4).ToString.Trim
-                    Else
-                        dr("DateOfDeduction") = ""
-                    End If
-                    dt.Rows.Add(dr)
                 End If
-            End If
-            lnRowCount = lnRowCount + 1
-        Loop
+                lnRowCount = lnRowCount + 1
+            Loop
         Finally
-        oReader.Close()
+            oReader.Close()
         End Try
         ' The new rows are saved in one batch after the whole file has been read, so a failure
         ' here leaves the table already cleared.
@@ -254,181 +254,181 @@ Partial Public Class frmForm26QB
         End If
         Dim driver = New DriverForAutomation(strWebbrowser)
         Try
-        driver.Navigate("https://onlineservices.tin.egov-nsdl.com/etaxnew/tdsnontds.jsp")
+            driver.Navigate("https://onlineservices.tin.egov-nsdl.com/etaxnew/tdsnontds.jsp")
 
 
-        ' This waits without a timeout for the form page, and DoEvents keeps this window
-        ' responsive meanwhile. An empty URL ends the run without filling anything.
-        While Not driver.Url.Contains("https://onlineservices.tin.egov-nsdl.com/etaxnew/tdsnontds.jsp")
-            If driver.Url() = "" Then Return
-            Application.DoEvents()
-        End While
-        driver.ClickByXpath("//*[@id='selectform']/div[3]/div[1]/section/div/div/a")
+            ' This waits without a timeout for the form page, and DoEvents keeps this window
+            ' responsive meanwhile. An empty URL ends the run without filling anything.
+            While Not driver.Url.Contains("https://onlineservices.tin.egov-nsdl.com/etaxnew/tdsnontds.jsp")
+                If driver.Url() = "" Then Return
+                Application.DoEvents()
+            End While
+            driver.ClickByXpath("//*[@id='selectform']/div[3]/div[1]/section/div/div/a")
 
 
-        While Not driver.Url.Contains("https://onlineservices.tin.egov-nsdl.com/etaxnew/")
-            If driver.Url() = "" Then Return
-            Application.DoEvents()
-        End While
+            While Not driver.Url.Contains("https://onlineservices.tin.egov-nsdl.com/etaxnew/")
+                If driver.Url() = "" Then Return
+                Application.DoEvents()
+            End While
 
-        ' The two radio buttons choose between the page options "0020" and "0021". If neither is
-        ' checked, the page default is left as it is.
-        If optMajor1.Checked Then
-            driver.PerformRadioClickById("0020")
-        ElseIf optMajor2.Checked Then
-            driver.PerformRadioClickById("0021")
-        End If
-
-
-        driver.PerformRadioClickById("Indian")
-        ' The page asks for each PAN twice to confirm it, so the same value goes into both boxes.
-        driver.PerformsendKeysById("PAN_purchaser", txtTransfereePAN.Text)
-        driver.PerformsendKeysById("ConfirmTransferee", txtTransfereePAN.Text)
-        driver.PerformsendKeysById("PAN_seller", txtTransferorPAN.Text)
-        driver.PerformsendKeysById("ConfirmTransferers", txtTransferorPAN.Text)
-
-        ' The address section is filled only once the driver reports the page ready. The same
-        ' empty-URL exit applies here.
-        While Not driver.PageSource_contains
-            If driver.Url() = "" Then Return
-            Application.DoEvents()
-        End While
-        driver.PerformsendKeysById("Add_Line2", txtTransfereePremises.Text)
-        driver.PerformXPathSendKey("//*[@id='div_add_Line1_error']/div/input", txtTransfereeFlat.Text)
-        driver.PerformXPathSendKey("//*[@id='div_add_Line3_error']/div/input", txtTransfereeRoad.Text)
-        driver.PerformXPathSendKey("//*[@id='div_add_Line5_error']/div/input", txtTransfereeCity.Text)
-        driver.PerformDropdownselectByTextByXPath("//*[@id='div_add_state_error']/div/select", cboTransfereeState.Text)
-        driver.PerformXPathSendKey("//*[@id='div_add_pin_error']/div/input", txtTransfereePIN.Text)
-        driver.PerformXPathSendKey("//*[@id='div_add_email_error']/div/input", txtTransfereeEmail.Text)
-        driver.PerformXPathSendKey("//*[@id='div_add_mobile_error']/div/input", txtTransfereeMobileNo.Text)
-
-        ' Only the first two entries are sent, and both by their visible text. If nothing is
-        ' selected, the page dropdown is left unchanged.
-        If cboTransferee.SelectedIndex = 0 Then
-            driver.PerformDropdownselectByTextByXPath("//*[@id='div_add_Buyer_error']/div/div/select", cboTransferee.Text)
-        ElseIf cboTransferee.SelectedIndex = 1 Then
-            driver.PerformDropdownselectByTextByXPath("//*[@id='div_add_Buyer_error']/div/div/select", cboTransferee.Text)
-        End If
+            ' The two radio buttons choose between the page options "0020" and "0021". If neither is
+            ' checked, the page default is left as it is.
+            If optMajor1.Checked Then
+                driver.PerformRadioClickById("0020")
+            ElseIf optMajor2.Checked Then
+                driver.PerformRadioClickById("0021")
+            End If
 
 
-        driver.PerformXPathSendKey("//*[@id='div_transferer_Add_Line2_error']/div/input", txtTransferorPremises.Text)
-        driver.PerformXPathSendKey("//*[@id='div_transferer_Add_Line1_error']/div/input", txtTransferorFlat.Text)
-        driver.PerformXPathSendKey("//*[@id='div_transferer_Add_Line3_error']/div/input", txtTransferorRoad.Text)
-        driver.PerformXPathSendKey("//*[@id='div_transferer_Add_Line5_error']/div/input", txtTransferorCity.Text)
-        driver.PerformDropdownselectByTextByXPath("//*[@id='div_transferer_Add_State_error']/div/select", cboTransferorState.Text)
-        driver.PerformXPathSendKey("//*[@id='div_transferer_Add_PIN_error']/div/input", txtTransferorPIN.Text)
+            driver.PerformRadioClickById("Indian")
+            ' The page asks for each PAN twice to confirm it, so the same value goes into both boxes.
+            driver.PerformsendKeysById("PAN_purchaser", txtTransfereePAN.Text)
+            driver.PerformsendKeysById("ConfirmTransferee", txtTransfereePAN.Text)
+            driver.PerformsendKeysById("PAN_seller", txtTransferorPAN.Text)
+            driver.PerformsendKeysById("ConfirmTransferers", txtTransferorPAN.Text)
 
-        driver.PerformXPathSendKey("//*[@id='div_transferer_Add_EMAIL_error']/div/input", txtTransferorEmail.Text)
-        driver.PerformXPathSendKey("//*[@id='div_transferer_Add_MOBILE_error']/div/input", txtTransferorMobileNo.Text)
+            ' The address section is filled only once the driver reports the page ready. The same
+            ' empty-URL exit applies here.
+            While Not driver.PageSource_contains
+                If driver.Url() = "" Then Return
+                Application.DoEvents()
+            End While
+            driver.PerformsendKeysById("Add_Line2", txtTransfereePremises.Text)
+            driver.PerformXPathSendKey("//*[@id='div_add_Line1_error']/div/input", txtTransfereeFlat.Text)
+            driver.PerformXPathSendKey("//*[@id='div_add_Line3_error']/div/input", txtTransfereeRoad.Text)
+            driver.PerformXPathSendKey("//*[@id='div_add_Line5_error']/div/input", txtTransfereeCity.Text)
+            driver.PerformDropdownselectByTextByXPath("//*[@id='div_add_state_error']/div/select", cboTransfereeState.Text)
+            driver.PerformXPathSendKey("//*[@id='div_add_pin_error']/div/input", txtTransfereePIN.Text)
+            driver.PerformXPathSendKey("//*[@id='div_add_email_error']/div/input", txtTransfereeEmail.Text)
+            driver.PerformXPathSendKey("//*[@id='div_add_mobile_error']/div/input", txtTransfereeMobileNo.Text)
 
-        If cboTransferor.SelectedIndex = 0 Then
-            driver.PerformDropdownselectByTextByXPath("//*[@id='div_add_Seller_error']/div/div/select", cboTransferor.Text)
-        ElseIf cboTransferor.SelectedIndex = 1 Then
-            driver.PerformDropdownselectByTextByXPath("//*[@id='div_add_Seller_error']/div/div/select", cboTransferor.Text)
-        End If
+            ' Only the first two entries are sent, and both by their visible text. If nothing is
+            ' selected, the page dropdown is left unchanged.
+            If cboTransferee.SelectedIndex = 0 Then
+                driver.PerformDropdownselectByTextByXPath("//*[@id='div_add_Buyer_error']/div/div/select", cboTransferee.Text)
+            ElseIf cboTransferee.SelectedIndex = 1 Then
+                driver.PerformDropdownselectByTextByXPath("//*[@id='div_add_Buyer_error']/div/div/select", cboTransferee.Text)
+            End If
 
-        While Not driver.PageSource_contains1
-            If driver.Url() = "" Then Return
-            Application.DoEvents()
-        End While
 
-        If cboPropertype.SelectedIndex = 0 Then
-            driver.PerformDropdownselectByTextByXPath("//*[@id='div_propertyType_error']/div/select", cboPropertype.Text)
-        ElseIf cboPropertype.SelectedIndex = 1 Then
-            driver.PerformDropdownselectByTextByXPath("//*[@id='div_propertyType_error']/div/select", cboPropertype.Text)
-        End If
+            driver.PerformXPathSendKey("//*[@id='div_transferer_Add_Line2_error']/div/input", txtTransferorPremises.Text)
+            driver.PerformXPathSendKey("//*[@id='div_transferer_Add_Line1_error']/div/input", txtTransferorFlat.Text)
+            driver.PerformXPathSendKey("//*[@id='div_transferer_Add_Line3_error']/div/input", txtTransferorRoad.Text)
+            driver.PerformXPathSendKey("//*[@id='div_transferer_Add_Line5_error']/div/input", txtTransferorCity.Text)
+            driver.PerformDropdownselectByTextByXPath("//*[@id='div_transferer_Add_State_error']/div/select", cboTransferorState.Text)
+            driver.PerformXPathSendKey("//*[@id='div_transferer_Add_PIN_error']/div/input", txtTransferorPIN.Text)
 
-        driver.PerformXPathSendKey("//*[@id='div_p_Add_Line2']/div/input", txtPropertyPremises.Text)
-        driver.PerformXPathSendKey("//*[@id='p_Add_Line1']", txtPropertyFlat.Text)
-        driver.PerformXPathSendKey("//*[@id='div_p_Add_Line3_error']/div/input", txtPropertyRoad.Text)
-        driver.PerformXPathSendKey("//*[@id='div_p_Add_Line5_error']/div/input", txtPropertyCity.Text)
-        driver.PerformDropdownselectByTextByXPath("//*[@id='div_p_Add_State_error']/div/select", cboPropertyState.Text)
-        driver.PerformXPathSendKey("//*[@id='div_p_Add_PIN_error']/div/input", txtPropertyPIN.Text)
-        ' An agreement date that cannot be parsed is skipped, which leaves the page's date
-        ' dropdowns untouched.
-        If IsDate(txtAgreementDate.Text) Then
-            Dim lnDeductionDay As Short
-            lnDeductionDay = Format(CDate(txtAgreementDate.Text), "dd")
-            driver.PerformDropdownselectByTextByXPath("//*[@id='div_agreement_error']/div/div/select[2]", Format(CDate(txtAgreementDate.Text), "MMM"))
-            Threading.Thread.Sleep(200)
-            ' The day is sent through a number, so "05" becomes "5" and must match the dropdown
-            ' text written without a leading zero.
-            driver.PerformDropdownselectByTextByXPath("//*[@id='div_agreement_error']/div/div/select[1]", Val(lnDeductionDay))
-            driver.PerformDropdownselectByTextByXPath("//*[@id='div_agreement_error']/div/div/select[3]", Format(CDate(txtAgreementDate.Text), "yyyy"))
+            driver.PerformXPathSendKey("//*[@id='div_transferer_Add_EMAIL_error']/div/input", txtTransferorEmail.Text)
+            driver.PerformXPathSendKey("//*[@id='div_transferer_Add_MOBILE_error']/div/input", txtTransferorMobileNo.Text)
 
-        End If
-        driver.PerformXPathSendKey("//*[@id='div_totalPropertyValue_error']/div/div/input", txtTotalConsideration.Text)
+            If cboTransferor.SelectedIndex = 0 Then
+                driver.PerformDropdownselectByTextByXPath("//*[@id='div_add_Seller_error']/div/div/select", cboTransferor.Text)
+            ElseIf cboTransferor.SelectedIndex = 1 Then
+                driver.PerformDropdownselectByTextByXPath("//*[@id='div_add_Seller_error']/div/div/select", cboTransferor.Text)
+            End If
 
-        If cboPayementType.SelectedIndex = 0 Then
-            driver.PerformDropdownselectByTextByXPath("//*[@id='div_paymentType_error']/div/div/select", cboPayementType.Text)
-        ElseIf cboPayementType.SelectedIndex = 1 Then
-            driver.PerformDropdownselectByTextByXPath("//*[@id='div_paymentType_error']/div/div/select", cboPayementType.Text)
-        End If
+            While Not driver.PageSource_contains1
+                If driver.Url() = "" Then Return
+                Application.DoEvents()
+            End While
 
-        ' Only the first payment row supplies the payment and deduction dates, whatever the number
-        ' of rows in the grid.
-        If IsDate(sprPaymentDetails_Sheet1.Cells(0, 1).Text) Then
-            Dim lnDeductionDay As Short
-            lnDeductionDay = Format(CDate(sprPaymentDetails_Sheet1.Cells(0, 1).Text), "dd")
-            driver.PerformDropdownselectByTextById("pymntMonth", Format(CDate(sprPaymentDetails_Sheet1.Cells(0, 1).Text), "MMM"))
-            Threading.Thread.Sleep(200)
-            driver.PerformDropdownselectByTextById("pymntDay", Val(lnDeductionDay))
-            driver.PerformDropdownselectByTextById("pymntYear", Format(CDate(sprPaymentDetails_Sheet1.Cells(0, 1).Text), "yyyy"))
+            If cboPropertype.SelectedIndex = 0 Then
+                driver.PerformDropdownselectByTextByXPath("//*[@id='div_propertyType_error']/div/select", cboPropertype.Text)
+            ElseIf cboPropertype.SelectedIndex = 1 Then
+                driver.PerformDropdownselectByTextByXPath("//*[@id='div_propertyType_error']/div/select", cboPropertype.Text)
+            End If
 
-        End If
-        If IsDate(sprPaymentDetails_Sheet1.Cells(0, 4).Text) Then
-            Dim lnDeductionDay As Short
-            lnDeductionDay = Format(CDate(sprPaymentDetails_Sheet1.Cells(0, 4).Text), "dd")
-            driver.PerformDropdownselectByTextById("deductionMonth", Format(CDate(sprPaymentDetails_Sheet1.Cells(0, 4).Text), "MMM"))
-            Threading.Thread.Sleep(200)
-            driver.PerformDropdownselectByTextById("deductionDay", Val(lnDeductionDay))
-            driver.PerformDropdownselectByTextById("deductionYear", Format(CDate(sprPaymentDetails_Sheet1.Cells(0, 4).Text), "yyyy"))
+            driver.PerformXPathSendKey("//*[@id='div_p_Add_Line2']/div/input", txtPropertyPremises.Text)
+            driver.PerformXPathSendKey("//*[@id='p_Add_Line1']", txtPropertyFlat.Text)
+            driver.PerformXPathSendKey("//*[@id='div_p_Add_Line3_error']/div/input", txtPropertyRoad.Text)
+            driver.PerformXPathSendKey("//*[@id='div_p_Add_Line5_error']/div/input", txtPropertyCity.Text)
+            driver.PerformDropdownselectByTextByXPath("//*[@id='div_p_Add_State_error']/div/select", cboPropertyState.Text)
+            driver.PerformXPathSendKey("//*[@id='div_p_Add_PIN_error']/div/input", txtPropertyPIN.Text)
+            ' An agreement date that cannot be parsed is skipped, which leaves the page's date
+            ' dropdowns untouched.
+            If IsDate(txtAgreementDate.Text) Then
+                Dim lnDeductionDay As Short
+                lnDeductionDay = Format(CDate(txtAgreementDate.Text), "dd")
+                driver.PerformDropdownselectByTextByXPath("//*[@id='div_agreement_error']/div/div/select[2]", Format(CDate(txtAgreementDate.Text), "MMM"))
+                Threading.Thread.Sleep(200)
+                ' The day is sent through a number, so "05" becomes "5" and must match the dropdown
+                ' text written without a leading zero.
+                driver.PerformDropdownselectByTextByXPath("//*[@id='div_agreement_error']/div/div/select[1]", Val(lnDeductionDay))
+                driver.PerformDropdownselectByTextByXPath("//*[@id='div_agreement_error']/div/div/select[3]", Format(CDate(txtAgreementDate.Text), "yyyy"))
 
-        End If
+            End If
+            driver.PerformXPathSendKey("//*[@id='div_totalPropertyValue_error']/div/div/input", txtTotalConsideration.Text)
 
-        Dim DivRes, DivRem As Double
-        ' CDbl throws if the amount box is empty or not numeric, and the error ends the run after
-        ' the driver is closed.
-        DivRem = CDbl(txtTotalAmtPaid.Text)
-        ' This splits the amount into Indian place values. For example, 12,345,678 gives 1 crore,
-        ' 23 lakh, 45 thousand, 6 hundreds, 7 tens and 8 ones.
-        DivRes = Int(DivRem / 10000000)                      'Crores
-        ' Crores, lakhs and thousands are chosen only when they are non-zero. Hundreds, tens and
-        ' ones are always chosen, even when they are 0.
-        If DivRes > 0 Then
-            driver.PerformDropdownselectByTextByXPath("//*[@id='div_CRORES_error']/div/select", DivRes)
-        End If
-        DivRem = DivRem - (DivRes * 10000000)
-        DivRes = Int(DivRem / 100000)                     'Lacs
-        If DivRes > 0 Then
-            driver.PerformDropdownselectByTextByXPath("//*[@id='div_LAKH_error']/div/select", DivRes)
-        End If
-        DivRem = DivRem - (DivRes * 100000)
-        DivRes = Int(DivRem / 1000)                     'Thousands
-        If DivRes > 0 Then
-            driver.PerformDropdownselectByTextByXPath("//*[@id='div_THOUSANDS_error']/div/select", DivRes)
-        End If
-        DivRem = DivRem - (DivRes * 1000)
+            If cboPayementType.SelectedIndex = 0 Then
+                driver.PerformDropdownselectByTextByXPath("//*[@id='div_paymentType_error']/div/div/select", cboPayementType.Text)
+            ElseIf cboPayementType.SelectedIndex = 1 Then
+                driver.PerformDropdownselectByTextByXPath("//*[@id='div_paymentType_error']/div/div/select", cboPayementType.Text)
+            End If
 
-        DivRes = Int(DivRem / 100)                     'Hundred
-        driver.PerformDropdownselectByTextByXPath("//*[@id='div_HUNDREDS_error']/div/select", DivRes)
+            ' Only the first payment row supplies the payment and deduction dates, whatever the number
+            ' of rows in the grid.
+            If IsDate(sprPaymentDetails_Sheet1.Cells(0, 1).Text) Then
+                Dim lnDeductionDay As Short
+                lnDeductionDay = Format(CDate(sprPaymentDetails_Sheet1.Cells(0, 1).Text), "dd")
+                driver.PerformDropdownselectByTextById("pymntMonth", Format(CDate(sprPaymentDetails_Sheet1.Cells(0, 1).Text), "MMM"))
+                Threading.Thread.Sleep(200)
+                driver.PerformDropdownselectByTextById("pymntDay", Val(lnDeductionDay))
+                driver.PerformDropdownselectByTextById("pymntYear", Format(CDate(sprPaymentDetails_Sheet1.Cells(0, 1).Text), "yyyy"))
 
-        DivRem = DivRem - (DivRes * 100)
-        DivRes = Int(DivRem / 10)   'Tens
-        driver.PerformDropdownselectByTextByXPath("/html/body/div[2]/div[2]/div[2]/div[2]/div/section/div/form/div/div[2]/section[3]/div[20]/div/select", DivRes)
-        DivRem = Int(DivRem - (DivRes * 10))
+            End If
+            If IsDate(sprPaymentDetails_Sheet1.Cells(0, 4).Text) Then
+                Dim lnDeductionDay As Short
+                lnDeductionDay = Format(CDate(sprPaymentDetails_Sheet1.Cells(0, 4).Text), "dd")
+                driver.PerformDropdownselectByTextById("deductionMonth", Format(CDate(sprPaymentDetails_Sheet1.Cells(0, 4).Text), "MMM"))
+                Threading.Thread.Sleep(200)
+                driver.PerformDropdownselectByTextById("deductionDay", Val(lnDeductionDay))
+                driver.PerformDropdownselectByTextById("deductionYear", Format(CDate(sprPaymentDetails_Sheet1.Cells(0, 4).Text), "yyyy"))
 
-        driver.PerformDropdownselectByTextByXPath("//*[@id='div_ONES_error']/div/select", DivRem)
-        ' The full amount is also typed as a figure, next to the dropdowns that spell it out digit
-        ' by digit.
-        driver.PerformXPathSendKey("//*[@id='div_value_entered_user_error']/div/div/input", txtTotalAmtPaid.Text)
-        driver.PerformXPathSendKey("//*[@id='div_TDS_amt_error']/div/div/input", txtTDS.Text)
-        driver.PerformXPathSendKey("//*[@id='div_interest_error']/div/input", txtInterest.Text)
-        driver.PerformXPathSendKey("//*[@id='div_fee_error']/div/input", txtFee.Text)
+            End If
+
+            Dim DivRes, DivRem As Double
+            ' CDbl throws if the amount box is empty or not numeric, and the error ends the run after
+            ' the driver is closed.
+            DivRem = CDbl(txtTotalAmtPaid.Text)
+            ' This splits the amount into Indian place values. For example, 12,345,678 gives 1 crore,
+            ' 23 lakh, 45 thousand, 6 hundreds, 7 tens and 8 ones.
+            DivRes = Int(DivRem / 10000000)                      'Crores
+            ' Crores, lakhs and thousands are chosen only when they are non-zero. Hundreds, tens and
+            ' ones are always chosen, even when they are 0.
+            If DivRes > 0 Then
+                driver.PerformDropdownselectByTextByXPath("//*[@id='div_CRORES_error']/div/select", DivRes)
+            End If
+            DivRem = DivRem - (DivRes * 10000000)
+            DivRes = Int(DivRem / 100000)                     'Lacs
+            If DivRes > 0 Then
+                driver.PerformDropdownselectByTextByXPath("//*[@id='div_LAKH_error']/div/select", DivRes)
+            End If
+            DivRem = DivRem - (DivRes * 100000)
+            DivRes = Int(DivRem / 1000)                     'Thousands
+            If DivRes > 0 Then
+                driver.PerformDropdownselectByTextByXPath("//*[@id='div_THOUSANDS_error']/div/select", DivRes)
+            End If
+            DivRem = DivRem - (DivRes * 1000)
+
+            DivRes = Int(DivRem / 100)                     'Hundred
+            driver.PerformDropdownselectByTextByXPath("//*[@id='div_HUNDREDS_error']/div/select", DivRes)
+
+            DivRem = DivRem - (DivRes * 100)
+            DivRes = Int(DivRem / 10)   'Tens
+            driver.PerformDropdownselectByTextByXPath("/html/body/div[2]/div[2]/div[2]/div[2]/div/section/div/form/div/div[2]/section[3]/div[20]/div/select", DivRes)
+            DivRem = Int(DivRem - (DivRes * 10))
+
+            driver.PerformDropdownselectByTextByXPath("//*[@id='div_ONES_error']/div/select", DivRem)
+            ' The full amount is also typed as a figure, next to the dropdowns that spell it out digit
+            ' by digit.
+            driver.PerformXPathSendKey("//*[@id='div_value_entered_user_error']/div/div/input", txtTotalAmtPaid.Text)
+            driver.PerformXPathSendKey("//*[@id='div_TDS_amt_error']/div/div/input", txtTDS.Text)
+            driver.PerformXPathSendKey("//*[@id='div_interest_error']/div/input", txtInterest.Text)
+            driver.PerformXPathSendKey("//*[@id='div_fee_error']/div/input", txtFee.Text)
 
         Finally
-        ' The driver is closed on every exit, including the early returns above.
-        driver.DisposeForDriver(strWebbrowser)
+            ' The driver is closed on every exit, including the early returns above.
+            driver.DisposeForDriver(strWebbrowser)
         End Try
     End Sub
 
