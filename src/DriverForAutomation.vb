@@ -351,7 +351,7 @@ Public Class DriverForAutomation
 
         wEles = driver.FindElements(By.Name(ElementName))
         ' Skips typing when the current URL is empty or cannot be read.
-        If DriverClose() = False Then Exit Function
+        If IsBrowserOpen() = False Then Exit Function
 
         For Each wEle In wEles
             wEle.SendKeys(ElementValue)
@@ -813,7 +813,7 @@ Public Class DriverForAutomation
     End Function
     ''' <summary>
     ''' Returns "" when nothing matches or any call throws. Returns Nothing when the session is gone
-    ''' or DriverClose fails. A VB "=" comparison treats both as the empty string, so the
+    ''' or IsBrowserOpen fails. A VB "=" comparison treats both as the empty string, so the
     ''' PageSource_contains* checks see False either way.
     ''' </summary>
     Public Function getInnerTextbyXpath(ByVal elementName As String) As String
@@ -830,7 +830,7 @@ Public Class DriverForAutomation
                 End If
 
                 If wEles.Count > 0 Then
-                    If DriverClose() = False Then Exit Function
+                    If IsBrowserOpen() = False Then Exit Function
                     Return wEles(0).Text
 
                 Else
@@ -953,7 +953,7 @@ Public Class DriverForAutomation
     ''' False comes back either from the exception branch or, when Url is empty, from falling off
     ''' the end. Callers therefore treat a blank URL the same as an unreachable browser.
     ''' </summary>
-    Public Function DriverClose() As Boolean
+    Public Function IsBrowserOpen() As Boolean
         Try
             If driver.Url <> "" Then
                 Return True

@@ -21,7 +21,7 @@ Public Class clsITD
         ' Ends the whole login quietly if the browser is closed or has no URL; otherwise it waits
         ' until the portal moves to the password step.
         Do
-            If driverChallan.DriverClose() = False Then Exit Sub
+            If driverChallan.IsBrowserOpen() = False Then Exit Sub
             If driverChallan.Url = vbNullString Then Exit Sub
             Application.DoEvents()
         Loop Until driverChallan.Url.Contains("password") = True
@@ -35,7 +35,7 @@ Public Class clsITD
         ' When the portal reports another active session, the popup's second button is clicked on
         ' every pass until the dashboard URL appears.
         Do
-            If driverChallan.DriverClose() = False Then Exit Sub
+            If driverChallan.IsBrowserOpen() = False Then Exit Sub
             If driverChallan.Url = vbNullString Then Exit Sub
             If driverChallan.GetContent("body").ToString.Contains("session is currently active") = True Then
                 driverChallan.ClickByXpath("//*[@id='loginMaxAttemptsPopup']/div/div/div[3]/button[2]")
@@ -69,7 +69,7 @@ Public Class clsITD
         End Select
         ' Every branch ends by disposing the driver and closing it.
         driverChallan.DisposeForDriver("Chrome")
-        driverChallan.DriverClose()
+        driverChallan.IsBrowserOpen()
     End Sub
     Private Sub Challan281(ByVal driverChallan As DriverForAutomation, ByVal strSec() As String, ByVal strAYChallan As String)
         ' Reopens the navigation menu from the dashboard; span[2] is the payment entry, while

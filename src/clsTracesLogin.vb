@@ -13,7 +13,7 @@ Public Class clsTracesLogin
         System.Threading.Thread.Sleep(200)
         chrome.ClickByXpath("//*[@id='proceed-link']") 'Click on Link
         While (chrome.getInnerTextbyXpath("/html/body/div[1]/div[3]/div[3]/h2") <> "BIN View")
-            If chrome.DriverClose = False Then
+            If chrome.IsBrowserOpen = False Then
                 Exit Sub
             End If
             If chrome.Url = "" Then
@@ -59,7 +59,7 @@ Public Class clsTracesLogin
         System.Threading.Thread.Sleep(400)
         chrome.ClickByXpath("//*[@id='maincontentid']/app-login/div/app-login-page/div/div[2]/div[1]/div[2]/button")
         Do 'Login Form
-            If chrome.DriverClose = True Then
+            If chrome.IsBrowserOpen = True Then
                 Exit Sub
             End If
             If chrome.Url = "" Then
@@ -73,7 +73,7 @@ Public Class clsTracesLogin
         System.Threading.Thread.Sleep(300)
         chrome.ClickByXpath("//*[@id='maincontentid']/app-login/div/app-password-page/div[1]/div[2]/div[1]/div[5]/button")
         Do 'Login Form
-            If chrome.DriverClose = True Then
+            If chrome.IsBrowserOpen = True Then
                 Exit Sub
             End If
             If chrome.Url = "" Then
@@ -95,7 +95,7 @@ Public Class clsTracesLogin
         chrome.ClickByXpath("/html/body/div[2]/div[3]/div/div/div/span[1]/span/button")
         System.Threading.Thread.Sleep(400)
         Do 'Login Form
-            If chrome.DriverClose = True Then
+            If chrome.IsBrowserOpen = True Then
                 Exit Sub
             End If
             If chrome.Url = "" Then

@@ -74,7 +74,7 @@ Partial Public Class frmForm26QB
         ' it waits. If the browser closes or its URL becomes empty, the method stops and fills
         ' nothing more.
         Do
-            If objDriver.DriverClose = False Then Exit Sub 'User Close Browser Window
+            If objDriver.IsBrowserOpen = False Then Exit Sub 'User Close Browser Window
             If objDriver.Url = "" Then Exit Sub
             System.Windows.Forms.Application.DoEvents()
         Loop While objDriver.GetClassTextbyId("steps-uid-0-h-1") <> "title current"
@@ -121,7 +121,7 @@ Partial Public Class frmForm26QB
 
         ' This wait has the same rule, for the property step.
         Do
-            If objDriver.DriverClose = False Then Exit Sub 'User Close Browser Window
+            If objDriver.IsBrowserOpen = False Then Exit Sub 'User Close Browser Window
             If objDriver.Url = "" Then Exit Sub
             System.Windows.Forms.Application.DoEvents()
         Loop While objDriver.GetClassTextbyId("steps-uid-0-h-2") <> "title current"
@@ -253,7 +253,7 @@ Partial Public Class frmForm26QB
         ' This wait has the same rule, for the step after the payment details. The method ends
         ' once that step is current.
         Do
-            If objDriver.DriverClose = False Then Exit Sub 'User Close Browser Window
+            If objDriver.IsBrowserOpen = False Then Exit Sub 'User Close Browser Window
             If objDriver.Url = "" Then Exit Sub
             System.Windows.Forms.Application.DoEvents()
         Loop While objDriver.GetClassTextbyId("steps-uid-0-h-3") <> "title current"
