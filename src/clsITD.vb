@@ -67,9 +67,8 @@ Public Class clsITD
                 DonloadChallanFile(driverChallan, strDate(0), strDate(1))
                 driverChallan.DisposeForDriver(strWebbrowser)
         End Select
-        ' Every branch ends by disposing the driver and closing it.
+        ' Every branch ends by disposing the driver.
         driverChallan.DisposeForDriver("Chrome")
-        driverChallan.IsBrowserOpen()
     End Sub
     Private Sub Challan281(ByVal driverChallan As DriverForAutomation, ByVal strSec() As String, ByVal strAYChallan As String)
         ' Reopens the navigation menu from the dashboard; span[2] is the payment entry, while
