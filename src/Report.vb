@@ -1,6 +1,13 @@
 Imports CrystalDecisions.CrystalReports.Engine
 Module Report
     Public ReportToView As ReportDocument
+    ''' <summary>Closes the report a preview showed last, before a new one takes its place.</summary>
+    Public Sub CloseReportToView()
+        If ReportToView IsNot Nothing Then
+            ReportToView.Close()
+            ReportToView.Dispose()
+        End If
+    End Sub
     Public Sub SetCrText(ByRef crReport As ReportDocument, strTextObjectName As String, strTextToSet As String)
         Dim crText As TextObject
         crText = crReport.ReportDefinition.ReportObjects.Item(strTextObjectName)

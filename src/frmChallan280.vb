@@ -403,10 +403,7 @@ Partial Public Class frmChallan280
 
     Private Sub btnPreview_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPreview.Click
         Me.Cursor = Cursors.WaitCursor
-        If ReportToView IsNot Nothing Then
-            ReportToView.Close()
-            ReportToView.Dispose()
-        End If
+        CloseReportToView()
         LoadReport()
         frmPreview.CrystalReportViewer1.ReportSource = ReportToView
         frmPreview.Show()

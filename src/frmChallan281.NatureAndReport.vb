@@ -331,10 +331,7 @@ Partial Public Class frmChallan281
         ' A fresh report is loaded for every preview. Populate281 only sets some fields
         ' conditionally, such as the company tick and the lakh words, so a reused report could
         ' keep text from an earlier preview.
-        If ReportToView IsNot Nothing Then
-            ReportToView.Close()
-            ReportToView.Dispose()
-        End If
+        CloseReportToView()
         ReportToView = Nothing
         ReportToView = New ReportDocument
         ' The report must be loaded before Populate281, because the text fields are looked up in

@@ -457,10 +457,7 @@ Partial Public Class frmChallan284
 
         ' A fresh report is loaded on every run because Populate284 only writes tick marks and
         ' never clears them. Reusing the document would keep ticks from an earlier choice.
-        If ReportToView IsNot Nothing Then
-            ReportToView.Close()
-            ReportToView.Dispose()
-        End If
+        CloseReportToView()
         ReportToView = Nothing
         ReportToView = New ReportDocument
         ReportToView.Load(Application.StartupPath & "\Reports\Challan284.rpt", OpenReportMethod.OpenReportByDefault)

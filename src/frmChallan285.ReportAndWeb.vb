@@ -200,10 +200,7 @@ Partial Public Class frmChallan285
         End If
         ' A fresh report document is loaded on every run. Populate285 writes ticks only for the
         ' checked option, so a reused document would keep ticks from an earlier choice.
-        If ReportToView IsNot Nothing Then
-            ReportToView.Close()
-            ReportToView.Dispose()
-        End If
+        CloseReportToView()
         ReportToView = Nothing
         ReportToView = New CrystalDecisions.CrystalReports.Engine.ReportDocument
         ReportToView.Load(Application.StartupPath & "\Reports\Challan285.rpt", CrystalDecisions.Shared.OpenReportMethod.OpenReportByDefault)

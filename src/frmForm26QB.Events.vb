@@ -480,10 +480,7 @@ Partial Public Class frmForm26QB
             blnMarginChange = False
         End If
 
-        If ReportToView IsNot Nothing Then
-            ReportToView.Close()
-            ReportToView.Dispose()
-        End If
+        CloseReportToView()
         ReportToView = Nothing
         ' A fresh report document is loaded on every preview, so nothing from an earlier run
         ' carries over.
