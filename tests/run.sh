@@ -24,4 +24,19 @@ export HOME="$out/home"
 cd "$out"
 # A window manager gives the windows focus, so forms get their Activated event as on a desktop.
 # A run that hangs (a window nobody answers) prints Mono's thread dump after 20 minutes and fails.
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" bash -c 'openbox > /dev/null 2>&1 & sleep 1; timeout -k 30 -s QUIT 1200 mono xunit.console.exe VeldeTor.Tests.dll -parallel none -noshadow'
+# Mono can also hang unloading the tests' domain once the last test is reported (its timer thread
+# aborted while sorting): a minute after "Finished:" the runner is stopped, and the reported results
+# decide.
+: > run.log
+(until grep -q "Finished:" run.log; do sleep 5; done; sleep 60; pkill -KILL -f "^mono xunit.console.exe") &
+watch=$!
+set +e
+MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" bash -c 'openbox > /dev/null 2>&1 & sleep 1; timeout -k 30 -s QUIT 1200 mono xunit.console.exe VeldeTor.Tests.dll -parallel none -noshadow' > run.log 2>&1
+rc=$?
+cat run.log
+kill $watch 2>/dev/null
+if [ $rc -ne 0 ] && ! grep -q "TEST EXECUTION SUMMARY" run.log && grep -q "Finished:" run.log && ! grep -q -E "\[FAIL\]|\[FATAL" run.log; then
+  echo "The runner hung after the run finished; no test failed."
+  rc=0
+fi
+exit $rc
