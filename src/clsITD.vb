@@ -157,9 +157,12 @@ Public Class clsITD
         driverChallan.ClickByXpath("/html/body/app-root/div[1]/div[3]/app-dashboard/app-tds-payable-by-taxpayer/div/div/div/div[3]/div/div[1]/div[2]/button")
         Threading.Thread.Sleep(500)
 
-        ' Polls the URL with no delay and no driver-closed check until the tax breakup page opens,
-        ' so the If below always holds once this loop ends.
+        ' Waits, a tenth of a second a pass, until the tax breakup page opens; a closed browser
+        ' ends the flow, as in loginITD.
         Do
+            If driverChallan.IsBrowserOpen() = False Then Exit Sub
+            Application.DoEvents()
+            Threading.Thread.Sleep(100)
         Loop Until driverChallan.Url() = "https://eportal.incometax.gov.in/iec/foservices/#/dashboard/e-pay-tax/add-tax-breakup-details"
 
         If driverChallan.Url() = "https://eportal.incometax.gov.in/iec/foservices/#/dashboard/e-pay-tax/add-tax-breakup-details" Then
@@ -220,9 +223,11 @@ Public Class clsITD
         End Select
 
 
-        ' Same wait as in Challan281: the loop spins until the tax breakup page URL matches
-        ' exactly, with no delay or exit check.
+        ' Same wait as in Challan281, until the tax breakup page URL matches exactly.
         Do
+            If driverChallan.IsBrowserOpen() = False Then Exit Sub
+            Application.DoEvents()
+            Threading.Thread.Sleep(100)
         Loop Until driverChallan.Url() = "https://eportal.incometax.gov.in/iec/foservices/#/dashboard/e-pay-tax/add-tax-breakup-details"
         If driverChallan.Url() = "https://eportal.incometax.gov.in/iec/foservices/#/dashboard/e-pay-tax/add-tax-breakup-details" Then
             ' Amount fields are filled from strSec(1) to strSec(6) in the same order as in

@@ -166,7 +166,29 @@ Public Class EPaymentTests
                   Assert.Equal("250", Last(rec, "surcharge"))
                   Assert.Equal("40", Last(rec, "interest"))
                   Assert.Equal("0", Last(rec, "penalty"))
+
+                  ' Tax on Regular Assessment (400) picks no type on the portal, so the breakup page
+                  ' never opens: the user closing the browser ends the wait.
+                  frm.rad400.Checked = True
+                  rec = ChromeClick(Sub()
+                                        Threading.Tasks.Task.Run(Sub() CloseBrowserOnce("AssessmentYear="))
+                                        frm.btnEpayInctax.PerformClick()
+                                    End Sub)
+                  Assert.Null(Last(rec, "TypeOfPayment"))
+                  Assert.Null(Last(rec, "basicTax"))
               End Sub)
+    End Sub
+
+    ' Closes the browser, as its user does, a second after the portal stand-in records the line.
+    Private Sub CloseBrowserOnce(ByVal strLine As String)
+        Dim dtEnd = Date.Now.AddSeconds(60)
+        Do Until PortalRecord().Exists(Function(l) l.StartsWith(strLine)) OrElse Date.Now > dtEnd
+            Threading.Thread.Sleep(200)
+        Loop
+        Threading.Thread.Sleep(1000)
+        For Each p In Process.GetProcessesByName("chromium")
+            If Not File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("--type=") Then p.Kill()
+        Next
     End Sub
 
     ' A taxpayer in Raipur, selected in the list, and a form opened from the Forms menu.
