@@ -141,16 +141,16 @@ Partial Public Class frmForm26QB
         objDriver.PerformsendKeysByName("p_Add_PIN", txtPropertyPIN.Text)
         Thread.Sleep(500)
 
-        ' The date must be day/month/year with "/" separators. Day and year are chosen by option
+        ' The date is day/month/year, split at "/", "-" or ".". Day and year are chosen by option
         ' value, but month is chosen by index, so month 3 selects the fourth option, counting from
         ' 0. Text that is not a date leaves all three dropdowns unchanged.
         If IsDate(txtAgreementDate.Text) = True Then
             objDriver.ClickByXpath("/html/body/div[2]/div[2]/div[2]/div[2]/div/section/div/form/div/div[2]/section[3]/div[8]/div/div/select[1]")
-            objDriver.PerformDropdownselectByValueByName("agmt_day", txtAgreementDate.Text.Split("/")(0))
+            objDriver.PerformDropdownselectByValueByName("agmt_day", txtAgreementDate.Text.Split("/"c, "-"c, "."c)(0))
             Thread.Sleep(300)
-            objDriver.PerformDropdownselectByIndexByName("agmt_month", CInt(txtAgreementDate.Text.Split("/")(1)))
+            objDriver.PerformDropdownselectByIndexByName("agmt_month", CInt(txtAgreementDate.Text.Split("/"c, "-"c, "."c)(1)))
             Thread.Sleep(300)
-            objDriver.PerformDropdownselectByValueByName("agmt_year", txtAgreementDate.Text.Split("/")(2))
+            objDriver.PerformDropdownselectByValueByName("agmt_year", txtAgreementDate.Text.Split("/"c, "-"c, "."c)(2))
             Thread.Sleep(300)
         End If
         Thread.Sleep(300)
@@ -174,11 +174,11 @@ Partial Public Class frmForm26QB
         ' day/month/year rule as the agreement date.
         If IsDate(sprPaymentDetails_Sheet1.Cells(0, 1).Text) = True Then
             objDriver.ClickByXpath("/html/body/div[2]/div[2]/div[2]/div[2]/div/section/div/form/div/div[2]/section[3]/div[15]/div[1]/div/select[1]")
-            objDriver.PerformDropdownselectByValueByName("pymntDay", sprPaymentDetails_Sheet1.Cells(0, 1).Text.Split("/")(0))
+            objDriver.PerformDropdownselectByValueByName("pymntDay", sprPaymentDetails_Sheet1.Cells(0, 1).Text.Split("/"c, "-"c, "."c)(0))
             Thread.Sleep(300)
-            objDriver.PerformDropdownselectByIndexByName("pymntMonth", CInt(sprPaymentDetails_Sheet1.Cells(0, 1).Text.Split("/")(1)))
+            objDriver.PerformDropdownselectByIndexByName("pymntMonth", CInt(sprPaymentDetails_Sheet1.Cells(0, 1).Text.Split("/"c, "-"c, "."c)(1)))
             Thread.Sleep(300)
-            objDriver.PerformDropdownselectByValueByName("pymntYear", sprPaymentDetails_Sheet1.Cells(0, 1).Text.Split("/")(2))
+            objDriver.PerformDropdownselectByValueByName("pymntYear", sprPaymentDetails_Sheet1.Cells(0, 1).Text.Split("/"c, "-"c, "."c)(2))
             Thread.Sleep(300)
         End If
         Thread.Sleep(500)
@@ -186,11 +186,11 @@ Partial Public Class frmForm26QB
         ' The deduction date comes from column 4 of the first payment row.
         If IsDate(sprPaymentDetails_Sheet1.Cells(0, 4).Text) = True Then
             objDriver.ClickByXpath("/html/body/div[2]/div[2]/div[2]/div[2]/div/section/div/form/div/div[2]/section[3]/div[16]/div[1]/div/select[1]")
-            objDriver.PerformDropdownselectByValueByName("deductionDay", sprPaymentDetails_Sheet1.Cells(0, 4).Text.Split("/")(0))
+            objDriver.PerformDropdownselectByValueByName("deductionDay", sprPaymentDetails_Sheet1.Cells(0, 4).Text.Split("/"c, "-"c, "."c)(0))
             Thread.Sleep(300)
-            objDriver.PerformDropdownselectByIndexByName("deductionMonth", CInt(sprPaymentDetails_Sheet1.Cells(0, 4).Text.Split("/")(1)))
+            objDriver.PerformDropdownselectByIndexByName("deductionMonth", CInt(sprPaymentDetails_Sheet1.Cells(0, 4).Text.Split("/"c, "-"c, "."c)(1)))
             Thread.Sleep(500)
-            objDriver.PerformDropdownselectByValueByName("deductionYear", sprPaymentDetails_Sheet1.Cells(0, 4).Text.Split("/")(2))
+            objDriver.PerformDropdownselectByValueByName("deductionYear", sprPaymentDetails_Sheet1.Cells(0, 4).Text.Split("/"c, "-"c, "."c)(2))
         End If
         Thread.Sleep(300)
 
@@ -265,9 +265,9 @@ Partial Public Class frmForm26QB
     ''' the acknowledgement number. An expired demo licence only shows the message.
     ''' </summary>
     Private Sub btnEPaymentSubSequent_Click(sender As Object, e As EventArgs) Handles btnEPaymentSubSequent.Click
-        ' Any failure below is skipped silently, including a missing Internet Explorer or a
-        ' missing form field. The click then ends with the page partly filled or not opened.
-        On Error Resume Next
+        ' A failure below, such as a missing Internet Explorer or a missing form field, ends the
+        ' click with its message.
+        On Error GoTo IEError
         If LicenseType = License_Type.DEMO_EXPIRED Then
             MsgBox("Demo Version Expired.Challan will be completly filled with master data for e-Payment." & vbCrLf & "This feature available only with License Version" + vbCrLf + ("Pleasse contact Example Software Services Pvt. Ltd. " + vbCrLf + "PhNo. (0000) 5550100 Fax: (0000) 5550199"), MsgBoxStyle.Exclamation)
         Else
@@ -295,6 +295,9 @@ Partial Public Class frmForm26QB
             ' financial year is shown.
             objIE.Document.Forms("OfflineSbi").elements("AssessYear").SelectedIndex = 1
         End If
+        Exit Sub
+IEError:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
     End Sub
 
     Private Sub btnPreviewPrintTable_Click(sender As Object, e As EventArgs) Handles btnPreviewPrintTable.Click
@@ -365,9 +368,9 @@ Partial Public Class frmForm26QB
         If LicenseType = License_Type.DEMO_EXPIRED Then
             MsgBox("Demo Version Expired.Challan will be completly filled with master data for e-Payment." & vbCrLf & "This feature available only with License Version" + vbCrLf + ("Pleasse contact Example Software Services Pvt. Ltd. " + vbCrLf + "PhNo. (0000) 5550100 Fax: (0000) 5550199"), MsgBoxStyle.Exclamation)
         Else
-            ' Error skipping starts only after the licence check, so the demo message path is not
-            ' affected.
-            On Error Resume Next
+            ' Errors are caught only after the licence check, so the demo message path is not
+            ' affected; one ends the click with its message.
+            On Error GoTo L4
             Dim objIE As Object
 
             objIE = CreateObject("InternetExplorer.Application")
@@ -411,6 +414,8 @@ Partial Public Class frmForm26QB
 L3:
             Return
             Resume L3
+L4:
+            MsgBox(Err.Description, MsgBoxStyle.Exclamation)
         End If
     End Sub
 
