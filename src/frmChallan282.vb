@@ -400,7 +400,7 @@ Partial Public Class frmChallan282
 
     ''' <summary>Fills the 282 challan page in Internet Explorer, as Challan 285 does; the browser stays open for the payment.</summary>
     Private Sub Epayment()
-        On Error Resume Next
+        On Error GoTo IEError
 
         Me.Cursor = Cursors.WaitCursor
         Dim WebBrowser1 As Object = New SHDocVw.InternetExplorer
@@ -428,6 +428,10 @@ Partial Public Class frmChallan282
         End With
 
         Me.Cursor = Cursors.Default
+        Exit Sub
+IEError:
+        Me.Cursor = Cursors.Default
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
     End Sub
 
     Private Sub btnEPaymentWeb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEPaymentWeb.Click

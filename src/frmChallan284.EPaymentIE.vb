@@ -6,7 +6,7 @@ Partial Public Class frmChallan284
     ''' Chrome. The browser is left open for the user to finish the payment.
     ''' </summary>
     Private Sub Epayment()
-        On Error Resume Next
+        On Error GoTo IEError
 
         Me.Cursor = Cursors.WaitCursor
         WebBrowser1 = New SHDocVw.InternetExplorer
@@ -37,5 +37,9 @@ Partial Public Class frmChallan284
         End With
 
         Me.Cursor = Cursors.Default
+        Exit Sub
+IEError:
+        Me.Cursor = Cursors.Default
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
     End Sub
 End Class

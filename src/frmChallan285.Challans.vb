@@ -2,11 +2,11 @@ Partial Public Class frmChallan285
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Opens a separate browser window and pre-fills the offline challan form. With On Error Resume
-    ''' Next, a missing form or field is skipped silently and the cursor is still reset.
+    ''' Opens a separate browser window and pre-fills the offline challan form. A failure, such as a
+    ''' missing browser, form or field, ends the fill with its message and resets the cursor.
     ''' </summary>
     Private Sub EpaymentSubSequentDate()
-        On Error Resume Next
+        On Error GoTo IEError
 
         Me.Cursor = Cursors.WaitCursor
         WebBrowser1 = New SHDocVw.InternetExplorer
@@ -35,6 +35,10 @@ Partial Public Class frmChallan285
         WebBrowser1.Document.Forms("OfflineSbi").elements("ack_no").value = txtAckNo.Text
 
         Me.Cursor = Cursors.Default
+        Exit Sub
+IEError:
+        Me.Cursor = Cursors.Default
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
 
 
     End Sub
@@ -43,7 +47,7 @@ Partial Public Class frmChallan285
     ''' Same browser flow as EpaymentSubSequentDate, but it fills the acknowledgement lookup form.
     ''' </summary>
     Private Sub ViewAcknowledgement()
-        On Error Resume Next
+        On Error GoTo IEError
 
         Me.Cursor = Cursors.WaitCursor
         WebBrowser1 = New SHDocVw.InternetExplorer
@@ -68,6 +72,10 @@ Partial Public Class frmChallan285
         WebBrowser1.Document.Forms("FetchAckNo").elements("Total").value = txtTotal.Text
 
         Me.Cursor = Cursors.Default
+        Exit Sub
+IEError:
+        Me.Cursor = Cursors.Default
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
 
 
     End Sub

@@ -6,7 +6,7 @@ Partial Public Class frmChallan285
     ''' Chrome. The browser is left open for the user to finish the payment.
     ''' </summary>
     Private Sub Epayment()
-        On Error Resume Next
+        On Error GoTo IEError
 
         Me.Cursor = Cursors.WaitCursor
         WebBrowser1 = New SHDocVw.InternetExplorer
@@ -56,5 +56,9 @@ Partial Public Class frmChallan285
         End With
 
         Me.Cursor = Cursors.Default
+        Exit Sub
+IEError:
+        Me.Cursor = Cursors.Default
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
     End Sub
 End Class
