@@ -44,6 +44,9 @@ Public Class EPaymentWizardTests
         RunUI(Sub()
                   Dim frm = Open26QB()
                   frm.chkChrome.Checked = False
+                  ' A payment date held as text with dashes, as an imported file gives it; the date
+                  ' check accepts it.
+                  frm.sprPaymentDetails_Sheet1.Cells(0, 1).Value = "10-03-2024"
                   Dim rec = ChromeClick(frm.btnEPayment)
                   Assert.Contains("step1_div6 clicked", rec)
                   Assert.Equal("Indian", Last(rec, "Residential"))
@@ -54,6 +57,7 @@ Public Class EPaymentWizardTests
                   Assert.Equal("491001", Last(rec, "transferer_Add_PIN"))
                   Assert.Equal("Ring Road", Last(rec, "p_Add_Line3"))
                   Assert.Equal({"5", "Mar", "2024"}, {Last(rec, "agmt_day"), Last(rec, "agmt_month"), Last(rec, "agmt_year")})
+                  Assert.Equal({"10", "Mar", "2024"}, {Last(rec, "pymntDay"), Last(rec, "pymntMonth"), Last(rec, "pymntYear")})
                   Assert.Equal({"12", "Mar", "2024"}, {Last(rec, "deductionDay"), Last(rec, "deductionMonth"), Last(rec, "deductionYear")})
                   Assert.Equal({"55", "12", "5"}, {Last(rec, "Lakh"), Last(rec, "Thousands"), Last(rec, "Ones")})
                   Assert.Equal(frm.txtTDSPer.Text, Last(rec, "TDS_rate"))
