@@ -44,7 +44,8 @@ Partial Public Class frmAssesseeIndex
     End Sub
 
     Public Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        On Error Resume Next
+        ' A backup that fails is shown, and the program stays open.
+        On Error GoTo L1
         Select Case MsgBox("Do you want to take the Backup of GalreRen Challan?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question)
             Case MsgBoxResult.Yes
                 cnChallan.Close()
@@ -55,6 +56,11 @@ Partial Public Class frmAssesseeIndex
             Case Else
                 End
         End Select
+L0:
+        Exit Sub
+L1:
+        MsgBox("Error at frmAssesseeIndex : btnExit_Click" & vbCrLf & Err.Description, MsgBoxStyle.Information)
+        Resume L0
     End Sub
 
     Private Sub btnExit_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.MouseHover

@@ -15,7 +15,8 @@ Public Class frmMDIParent
         ' Application.Exit (the prompt's Yes) closes the shell again: no second prompt then.
         If e.CloseReason = CloseReason.ApplicationExitCall Then Exit Sub
         frmAssesseeIndex.btnExit_Click(Nothing, Nothing)
-        ' Only Cancel comes back here (Yes exits, No ends): the shell stays open.
+        ' Only Cancel, or a backup that failed, comes back here (Yes exits, No ends): the shell
+        ' stays open.
         e.Cancel = True
     End Sub
     Private Sub MDIParent_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

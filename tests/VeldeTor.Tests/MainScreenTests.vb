@@ -316,6 +316,18 @@ Public Class MainScreenTests
                   Dim strFolder = StartWithDatabase()
                   Directory.CreateDirectory(Path.Combine(strFolder, "Backup"))
                   Dim frmMain = VeldeTor.My.MyProject.Forms.frmMDIParent
+                  ' A copy that fails on a full disk (the dated copy's name leads to /dev/full) is
+                  ' shown, and the program stays open.
+                  Dim strCopy = Path.Combine(strFolder, "Backup", "GalreRen Challan-" & Format(Date.Now, "dd MMM yyyy") & ".mdb")
+                  Process.Start("ln", "-s /dev/full """ & strCopy & """").WaitForExit()
+                  Answer(DialogResult.Yes)
+                  VeldeTor.My.MyProject.Forms.frmAssesseeIndex.btnExit.PerformClick()
+                  Pump()
+                  Assert.Contains(Messages, Function(m) m.StartsWith("Error at frmAssesseeIndex : btnExit_Click"))
+                  Assert.False(frmMain.IsDisposed)
+                  File.Delete(strCopy)
+                  Messages.Clear()
+
                   Answer(DialogResult.Yes)
                   Answer(DialogResult.Cancel) ' a second prompt would be kept from ending the tests with End
                   Answer(DialogResult.Cancel)
