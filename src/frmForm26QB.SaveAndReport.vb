@@ -186,14 +186,18 @@ Partial Public Class frmForm26QB
 
     End Sub
     Private Sub SaveForm26QB()
+        Dim trSave As OleDbTransaction = Nothing
 
         On Error GoTo L1
         ' Saving deletes any row with the same assessee, year, month and both PANs, then inserts a
-        ' new one, so saving the same key again replaces the record. Single quotes are doubled
-        ' because these values sit inside SQL string literals. AssesseeNo is numeric and left
-        ' unquoted.
+        ' new one, so saving the same key again replaces the record. Both run in one transaction,
+        ' so an insert that fails keeps the old record. Single quotes are doubled because these
+        ' values sit inside SQL string literals. AssesseeNo is numeric and left unquoted.
         strsql = "Delete From [Form 26QB] Where AssesseeNo = " & lnAssesseeNo.ToString & " And FY ='" & Replace(lblFY.Text, "'", "''") & "' And ForMonth='" & Replace(cboMonth.Text, "'", "''") & "'  And TransfereePAN='" & Replace(txtTransfereePAN.Text, "'", "''") & "' And TransferorPAN='" & Replace(txtTransferorPAN.Text, "'", "''") & "'"
-        RunSql(strsql)
+        If cnChallan.State <> ConnectionState.Open Then cnChallan.Open()
+        trSave = cnChallan.BeginTransaction()
+        Dim cmdDelete As OleDbCommand = New OleDbCommand(strsql, cnChallan, trSave)
+        cmdDelete.ExecuteNonQuery()
 
         ' OleDb binds parameters by position, not by name, so the AddWithValue calls below must
         ' stay in the same order as this VALUES list. Adding, removing or reordering a column
@@ -201,9 +205,7 @@ Partial Public Class frmForm26QB
         strsql = "insert into [Form 26QB] (AssesseeNo,FY,ForMonth,TaxApplicableCode,TransfereePAN,TransfereePANCatagory,TransfereeName,MoreThanOneTransferee,TransfereePremises,TransfereeFlat,TransfereeRoad,TransfereeCity,TransfereeState,TransfereePIN,TransfereeMobileNo,TransfereeEmailID,TransferorResident,TransferorPAN,TransferorPANCatagory,MoreThanOneTransferor,TransferorName,TransferorPremises,TransferorFlat,TransferorRoad,TransferorCity,TransferorState,TransferorPIN,TransferorEmailID,TransferorMobileNo,propertyType,PropertyPremises,PropertyFlat,PropertyRoad,PropertyCity,PropertyState,PropertyPIN,AgreementDate,TotalConsideration,PaymentType,Installment,Lumpsum,DepositDate,PaymentMode,TotalAmtPaid,TDS,TDSRate,Interest,Fee,TotalPayement,AckNo)values(@AssesseeNo,@FY,@ForMonth,@TaxApplicableCode,@TransfereePAN,@TransfereePANCatagory,@TransfereeName,@MoreThanOneTransferee,@TransfereePremises,@TransfereeFlat,@TransfereeRoad,@TransfereeCity,@TransfereeState,@TransfereePIN,@TransfereeMobileNo,@TransfereeEmailID,@TransferorResident,@TransferorPAN,@TransferorPANCatagory,@MoreThanOneTransferor,@TransferorName,@TransferorPremises,@TransferorFlat,@TransferorRoad,@TransferorCity,@TransferorState,@TransferorPIN,@TransferorEmailID,@TransferorMobileNo,@propertyType,@PropertyPremises,@PropertyFlat,@PropertyRoad,@PropertyCity,@PropertyState,@PropertyPIN,@AgreementDate,@TotalConsideration,@PaymentType,@Installment,@Lumpsum,@DepositDate,@PaymentMode,@TotalAmtPaid,@TDS,@TDSRate,@Interest,@Fee,@TotalPayement,@AckNo)"
 
 
-        ' Unlike SaveForm26QBDetails, no open check is made here, so cnChallan is used in whatever
-        ' state it is already in.
-        Dim cmdSave As OleDbCommand = New OleDbCommand(strsql, cnChallan)
+        Dim cmdSave As OleDbCommand = New OleDbCommand(strsql, cnChallan, trSave)
         cmdSave.CommandType = CommandType.Text
         cmdSave.Parameters.AddWithValue("AssesseeNo", lnAssesseeNo.ToString)
         cmdSave.Parameters.AddWithValue("FY", lblFY.Text)
@@ -273,12 +275,14 @@ Partial Public Class frmForm26QB
         cmdSave.Parameters.AddWithValue("AckNo", Val(txtAckNo.Text))
 
         cmdSave.ExecuteNonQuery()
+        trSave.Commit()
 
 L0:
         Exit Sub
 L1:
-        ' Any error in the save shows its description and leaves the sub. Resume L0 clears the
-        ' error state on the way out.
+        ' Any error in the save undoes the delete, shows its description and leaves the sub.
+        ' Resume L0 clears the error state on the way out.
+        If trSave IsNot Nothing Then trSave.Rollback()
         MsgBox("Error at frmForm26QB : SaveForm26QB " & vbCrLf & Err.Description, MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
         Resume L0
 

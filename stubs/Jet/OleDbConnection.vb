@@ -97,6 +97,11 @@ Namespace Global.System.Data.OleDb
             Close()
         End Sub
 
+        ''' <summary>Begins a local transaction on the open connection.</summary>
+        Public Function BeginTransaction() As OleDbTransaction
+            Return New OleDbTransaction(OpenSqlite("BeginTransaction").BeginTransaction())
+        End Function
+
         ''' <summary>The open SQLite connection; throws as OleDb does when it is not open.</summary>
         Friend Function OpenSqlite(ByVal method As String) As SqliteConnection
             If State <> ConnectionState.Open Then

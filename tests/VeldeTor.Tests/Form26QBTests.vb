@@ -66,6 +66,13 @@ Public Class Form26QBTests
                   Pump()
                   Assert.Equal({"1"}, Query(strFolder, "Select Count(*) From [Form 26QB]"))
                   Assert.Equal({"60000", "3750"}, Query(strFolder, "Select AmountOfTaxDeducted From [Form 26QB Details] Order By SrNo"))
+
+                  ' A save that the database refuses (its disk full) keeps the challan saved before.
+                  Query(strFolder, "CREATE TRIGGER DiskFull BEFORE INSERT ON [Form 26QB] BEGIN SELECT RAISE(ABORT, 'database or disk is full'); END")
+                  frm.btnSave.PerformClick()
+                  Pump()
+                  Assert.Contains(Messages, Function(m) m.StartsWith("Error at frmForm26QB : SaveForm26QB"))
+                  Assert.Equal({"1"}, Query(strFolder, "Select Count(*) From [Form 26QB]"))
               End Sub)
     End Sub
 
